@@ -1,0 +1,319 @@
+Imports System.Data.SqlClient
+Public Class COMP_ADD
+    Dim KKKK As Object
+    Dim CNNREP1, cnnq As New SqlConnection
+    Dim SQLSTAT, SOFCODE, OLDNM, HHHK As Object
+    Private Sub COMP_ADD_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+
+        Me.MdiParent = MDIMAIN
+        KKKK = DRVX + "\JMKEMS\EXPORT4.MDF"
+        CNNREP1 = New SqlConnection("SERVER=SQLNCLI10;AttachDBFileName=" & KKKK & ";Data Source=" & DATA_sRV & ";Uid=sa; Pwd=" & "YOUR_DB_PASSWORD" & ";")
+        cnnq = New SqlConnection("Server=" & DATA_sRV & ";Database=Master;Uid=sa; Pwd=" & "YOUR_DB_PASSWORD" & ";")
+
+        SOFCODE = ""
+        OLDNM = ""
+        cpick()
+        If commod = 1 Then
+            C1Button2.Visible = True
+            C1Button3.Visible = True
+            CSHNM.ReadOnly = True
+            C1Button2.BackColor = Color.SkyBlue
+        Else
+            C1Button2.Visible = False
+            CSHNM.ReadOnly = False
+            C1Button3.Visible = False
+        End If
+        HHHK = 0
+
+        Me.WindowState = FormWindowState.Normal
+        Me.WindowState = FormWindowState.Maximized
+    End Sub
+    '-----------------DATA LOAD------------------------
+    Private Sub COMPICK()
+        Dim COMPRS As DataSet
+        Dim COMPDA As SqlDataAdapter
+        Dim COMPDR As DataRow
+        Dim COMPBS As BindingManagerBase
+
+        SQLSTAT = "SELECT * FROM COMPFILE WHERE COMP_NAME=@COMP_NAME"
+        COMPDA = New SqlDataAdapter(SQLSTAT, CNNREP1)
+        COMPDA.SelectCommand.Parameters.AddWithValue("@COMP_NAME", CONM.Text)
+        COMPRS = New DataSet
+        COMPDA.Fill(COMPRS, "COMPFILE")
+        COMPBS = Me.BindingContext(COMPRS, "COMPFILE")
+        If COMPBS.Count >= 1 Then
+            COMPBS.Position = 1
+            COMPDR = COMPRS.Tables("COMPFILE").Rows(COMPBS.Position)
+            SOFCODE = Trim(COMPDR("COMP_CODE"))
+        End If
+
+    End Sub
+    Private Sub cpick()
+        Dim PDBASE As SqlDataAdapter
+        Dim PDDSET As DataSet
+        SQLSTAT = "SELECT COMP_NAME FROM COMPFILE"
+        PDBASE = New SqlDataAdapter(SQLSTAT, CNNREP1)
+        PDDSET = New DataSet
+        PDBASE.Fill(PDDSET, "COMPFILE")
+        With CONM
+            .DataSource = PDDSET
+            .DataMember = "COMPFILE"
+            .ColumnHeaders = False
+            .Splits(0).DisplayColumns(0).Width = 550
+            .ItemHeight = 20
+            .DropDownWidth = 600
+            .AutoCompletion = True
+            .AutoDropDown = True
+            .MaxDropDownItems = 10
+            .EmptyRows = True
+        End With
+    End Sub
+    Private Sub CONM_KeyDown(sender As Object, e As KeyEventArgs) Handles CONM.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            CADD.Focus()
+        End If
+    End Sub
+    Private Sub CONM_LostFocus(sender As Object, e As EventArgs) Handles CONM.LostFocus
+        If commod = 1 And HHHK = 0 Then
+            CADD.Text = ""
+            HEDR.Text = ""
+            FOTR.Text = ""
+            CSHNM.Text = ""
+            CADD2.Text = ""
+            CPAS.Text = ""
+            LFLNM.Text = ""
+            Dim TDBASE As SqlDataAdapter
+            Dim TDDSET As DataSet
+            Dim TDBS As BindingManagerBase
+            Dim TDDR As DataRow
+            Dim rant As String
+            rant = "SELECT * FROM COMPFILE WHERE COMP_NAME=@COMP_NAME"
+            TDBASE = New SqlDataAdapter(rant, SQLCNN)
+            TDBASE.SelectCommand.Parameters.AddWithValue("@COMP_NAME", CONM.Text)
+            TDDSET = New DataSet
+            TDBASE.Fill(TDDSET, "QUERYDATA")
+            TDBS = Me.BindingContext(TDDSET, "QUERYDATA")
+            If TDBS.Count >= 1 Then
+                TDBS.Position = 1
+                TDDR = TDDSET.Tables("QUERYDATA").Rows(TDBS.Position)
+                If IsDBNull(TDDR("COMP_ADD")) = False Then
+                    CADD.Text = TDDR("COMP_ADD")
+                End If
+                If IsDBNull(TDDR("COMP_HEAD")) = False Then
+                    HEDR.Text = TDDR("COMP_HEAD")
+                End If
+                If IsDBNull(TDDR("COMP_FOOT")) = False Then
+                    FOTR.Text = TDDR("COMP_FOOT")
+                End If
+                If IsDBNull(TDDR("COMPCODE")) = False Then
+                    CSHNM.Text = TDDR("COMPCODE")
+                End If
+                If IsDBNull(TDDR("COMP_PLACE")) = False Then
+                    CADD2.Text = TDDR("COMP_PLACE")
+                End If
+                If IsDBNull(TDDR("COMP_PASS")) = False Then
+                    CPAS.Text = TDDR("COMP_PASS")
+                End If
+                If IsDBNull(TDDR("COMP_LOG")) = False Then
+                    LFLNM.Text = TDDR("COMP_LOG")
+                End If
+            End If
+
+        End If
+    End Sub
+
+    Private Sub CONM_TextChanged(sender As Object, e As EventArgs) Handles CONM.TextChanged
+
+    End Sub
+
+    Private Sub CADD_TextChanged(sender As Object, e As EventArgs) Handles CADD.TextChanged
+
+    End Sub
+
+    Private Sub CADD1_KeyDown(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then
+            CADD2.Focus()
+        End If
+    End Sub
+
+    Private Sub CADD1_TextChanged(sender As Object, e As EventArgs)
+
+    End Sub
+
+    Private Sub CPAS_KeyDown(sender As Object, e As KeyEventArgs) Handles CPAS.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            CSHNM.Focus()
+        End If
+    End Sub
+
+    Private Sub CPAS_TextChanged(sender As Object, e As EventArgs) Handles CPAS.TextChanged
+
+    End Sub
+
+    Private Sub CSHNM_KeyDown(sender As Object, e As KeyEventArgs) Handles CSHNM.KeyDown
+        If e.KeyCode <> Keys.Enter AndAlso Not Char.IsLetter(ChrW(e.KeyData)) Then
+            Beep()
+            MsgBox("Wrong Key Press Try again Press on A to Z", vbCritical, "Caution....")
+            CSHNM.Text = ""
+            CSHNM.Focus()
+        End If
+    End Sub
+
+    Private Sub C1Button1_Click(sender As Object, e As EventArgs) Handles C1Button1.Click
+        Dim CNGT As Object
+        Dim cmd11 As SqlCommand
+        CNGT = 0
+        If Len(Trim(CONM.Text)) <> 0 And Len(Trim(CPAS.Text)) <> 0 And Len(Trim(CSHNM.Text)) <> 0 And commod = 0 Then
+            SQLSTAT = "SELECT * FROM COMPFILE WHERE COMP_NAME=@COMP_NAME"
+            Dim CGBASE As SqlDataAdapter
+            Dim CGDSET As DataSet
+            CGBASE = New SqlDataAdapter(SQLSTAT, CNNREP1)
+            CGBASE.SelectCommand.Parameters.AddWithValue("@COMP_NAME", CONM.Text)
+            CGDSET = New DataSet
+            CGBASE.Fill(CGDSET, "COMPFILE")
+            If Me.BindingContext(CGDSET, "COMPFILE").Count >= 1 Then
+                Beep()
+                CNGT = 1
+                MsgBox("Company Already Exists you cannot Add Again Change Something.....", vbCritical, "Duplicate Company...")
+                CONM.Focus()
+            End If
+            If CNGT = 0 Then
+                Dim RRRR As Object
+                RRRR = "INSERT INTO COMPFILE ([COMP_NAME],[COMP_ADD],[COMP_HEAD],[COMP_FOOT],[COMPCODE],[COMP_PLACE],[COMP_PASS],[COMP_LOG]) VALUES (@COMP_NAME,@COMP_ADD,@COMP_HEAD,@COMP_FOOT,@COMPCODE,@COMP_PLACE,@COMP_PASS,@COMP_LOG)"
+                cmd11 = New SqlCommand(RRRR, CNNREP1)
+                cmd11.Parameters.AddWithValue("@COMP_NAME", CONM.Text)
+                cmd11.Parameters.AddWithValue("@COMP_ADD", CADD.Text)
+                cmd11.Parameters.AddWithValue("@COMP_HEAD", HEDR.Text)
+                cmd11.Parameters.AddWithValue("@COMP_FOOT", FOTR.Text)
+                cmd11.Parameters.AddWithValue("@COMPCODE", CSHNM.Text)
+                cmd11.Parameters.AddWithValue("@COMP_PLACE", CADD2.Text)
+                cmd11.Parameters.AddWithValue("@COMP_PASS", CPAS.Text)
+                cmd11.Parameters.AddWithValue("@COMP_LOG", LFLNM.Text)
+                CNNREP1.Open()
+                cmd11.ExecuteNonQuery()
+
+
+                CNNREP1.Close()
+                Beep()
+                MsgBox("Company Launched Successfully.......", vbInformation, "Caution....")
+                End
+            End If
+        End If
+        If Len(Trim(CONM.Text)) <> 0 And Len(Trim(CPAS.Text)) <> 0 And Len(Trim(CSHNM.Text)) <> 0 And commod = 1 Then
+            SQLSTAT = "SELECT * FROM COMPFILE WHERE COMP_NAME=@COMP_NAME"
+            Dim CGBASE As SqlDataAdapter
+            Dim CGDSET As DataSet
+            CGBASE = New SqlDataAdapter(SQLSTAT, CNNREP1)
+            CGBASE.SelectCommand.Parameters.AddWithValue("@COMP_NAME", CONM.Text)
+            CGDSET = New DataSet
+            CGBASE.Fill(CGDSET, "COMPFILE")
+            If Me.BindingContext(CGDSET, "COMPFILE").Count >= 1 And CONM.Text <> OLDNM Then
+                Beep()
+                CNGT = 1
+                MsgBox("Company Already Exists you cannot Add Again Change Something.....", vbCritical, "Duplicate Company...")
+                CONM.Focus()
+            End If
+            If CNGT = 0 Then
+                Dim RRRR, QQQQ As Object
+                Dim cmd01 As SqlCommand
+                QQQQ = "DELETE FROM COMPFILE WHERE COMP_NAME=@OLD_NAME"
+                RRRR = "INSERT INTO COMPFILE ([COMP_NAME],[COMP_ADD],[COMP_HEAD],[COMP_FOOT],[COMPCODE],[COMP_PLACE],[COMP_PASS],[COMP_LOG]) VALUES (@COMP_NAME,@COMP_ADD,@COMP_HEAD,@COMP_FOOT,@COMPCODE,@COMP_PLACE,@COMP_PASS,@COMP_LOG)"
+                cmd11 = New SqlCommand(RRRR, CNNREP1)
+                cmd11.Parameters.AddWithValue("@COMP_NAME", CONM.Text)
+                cmd11.Parameters.AddWithValue("@COMP_ADD", CADD.Text)
+                cmd11.Parameters.AddWithValue("@COMP_HEAD", HEDR.Text)
+                cmd11.Parameters.AddWithValue("@COMP_FOOT", FOTR.Text)
+                cmd11.Parameters.AddWithValue("@COMPCODE", CSHNM.Text)
+                cmd11.Parameters.AddWithValue("@COMP_PLACE", CADD2.Text)
+                cmd11.Parameters.AddWithValue("@COMP_PASS", CPAS.Text)
+                cmd11.Parameters.AddWithValue("@COMP_LOG", LFLNM.Text)
+                cmd01 = New SqlCommand(QQQQ, CNNREP1)
+                cmd01.Parameters.AddWithValue("@OLD_NAME", OLDNM)
+
+                CNNREP1.Open()
+                cmd01.ExecuteNonQuery()
+                cmd11.ExecuteNonQuery()
+
+                CNNREP1.Close()
+                Beep()
+                MsgBox("Company Modification Successfully.......", vbInformation, "Caution....")
+                End
+            End If
+        End If
+    End Sub
+    Private Sub HEDR_TextChanged(sender As Object, e As EventArgs) Handles HEDR.TextChanged
+
+    End Sub
+
+    Private Sub C1Button2_Click(sender As Object, e As EventArgs) Handles C1Button2.Click
+        Dim PGPC As Object
+        PGPC = 0
+        If PGPC = 0 And C1Button2.BackColor = Color.SkyBlue Then
+            C1Button2.BackColor = Color.Green
+            OLDNM = CONM.Text
+            HHHK = 1
+            PGPC = 1
+        End If
+        If PGPC = 0 And C1Button2.BackColor = Color.Green Then
+            C1Button2.BackColor = Color.SkyBlue
+            OLDNM = ""
+            HHHK = 0
+
+            PGPC = 1
+        End If
+    End Sub
+
+    Private Sub C1Button3_Click(sender As Object, e As EventArgs) Handles C1Button3.Click
+        If commod = 1 Then
+
+            If MsgBox("If You Delete Company all document of this company will be destroyed......" + vbNewLine + "Are you Sure to delete Company....", vbQuestion + vbCritical + vbYesNo, "Message") = vbYes Then
+
+                Dim RRRR, QQQQ, qqqq1, qqqq2, qqwe, wew, pucuc, uuu, aReturnValue As Object
+                Dim cmd01, cmd02, cmd03, cmd04, cmd05, cmd06, cmd07, cmd08, cmd09 As SqlCommand
+                qqwe = "DELETE FROM COMPFILE WHERE COMPCODE=@CODE"
+                qqqq1 = "DELETE FROM EXPORT_BSET WHERE EXPORT_COMP_CODE=@CODE"
+                QQQQ = "DELETE FROM EXPORT_CONT WHERE EXPORT_COMP_CODE=@CODE"
+                qqqq2 = "DELETE FROM EXPORT_ITEM WHERE EXPORT_COMP_CODE=@CODE"
+                wew = "DELETE FROM EXPORT_MAIN WHERE EXPORT_COMP_CODE=@CODE"
+                pucuc = "DELETE FROM EXPORT_NGO WHERE EXPORT_COMP_CODE=@CODE"
+                uuu = "DELETE FROM PI_MAIN WHERE PI_COMP_CODE=@CODE"
+                aReturnValue = "DELETE FROM PI_TRAN WHERE PI_COMP_CODE=@CODE"
+                RRRR = "DELETE FROM SERMAST WHERE SER_COMPCODE=@CODE"
+                cmd01 = New SqlCommand(qqwe, CNNREP1)
+                cmd02 = New SqlCommand(qqqq1, CNNREP1)
+                cmd03 = New SqlCommand(QQQQ, CNNREP1)
+                cmd04 = New SqlCommand(qqqq2, CNNREP1)
+                cmd05 = New SqlCommand(wew, CNNREP1)
+                cmd06 = New SqlCommand(pucuc, CNNREP1)
+                cmd07 = New SqlCommand(uuu, CNNREP1)
+                cmd08 = New SqlCommand(aReturnValue, CNNREP1)
+                cmd09 = New SqlCommand(RRRR, CNNREP1)
+                cmd01.Parameters.AddWithValue("@CODE", CSHNM.Text)
+                cmd02.Parameters.AddWithValue("@CODE", CSHNM.Text)
+                cmd03.Parameters.AddWithValue("@CODE", CSHNM.Text)
+                cmd04.Parameters.AddWithValue("@CODE", CSHNM.Text)
+                cmd05.Parameters.AddWithValue("@CODE", CSHNM.Text)
+                cmd06.Parameters.AddWithValue("@CODE", CSHNM.Text)
+                cmd07.Parameters.AddWithValue("@CODE", CSHNM.Text)
+                cmd08.Parameters.AddWithValue("@CODE", CSHNM.Text)
+                cmd09.Parameters.AddWithValue("@CODE", CSHNM.Text)
+                CNNREP1.Open()
+                cmd01.ExecuteNonQuery()
+                cmd02.ExecuteNonQuery()
+                cmd03.ExecuteNonQuery()
+                cmd04.ExecuteNonQuery()
+                cmd05.ExecuteNonQuery()
+                cmd06.ExecuteNonQuery()
+                cmd07.ExecuteNonQuery()
+                cmd08.ExecuteNonQuery()
+                cmd09.ExecuteNonQuery()
+                CNNREP1.Close()
+                Beep()
+                MsgBox("Company Deleted Done.......", vbInformation, "Caution....")
+                End
+            End If
+        End If
+    End Sub
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class EXForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents C1DockingTabPage5 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents EX_COFD As C1.Win.C1List.C1Combo
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents EX_FDEST As C1.Win.C1List.C1Combo
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents EX_POLD As C1.Win.C1List.C1Combo
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents EX_PORBP As C1.Win.C1List.C1Combo
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents EX_COOG As C1.Win.C1List.C1Combo
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents EX_POD As C1.Win.C1List.C1Combo
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents EX_VLNO As C1.Win.C1List.C1Combo
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents EX_PCBY As C1.Win.C1List.C1Combo
+    Friend WithEvents EX_CSNO As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents EX_SBNO As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents EX_GRFN As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents EX_BLNO As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents EX_BLDT As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents EX_COTYPE As C1.Win.C1List.C1Combo
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents EX_FARS As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents EX_FCR As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents EX_FAD As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents EX_FR As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents EX_NOCT As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents EX_INSAMT As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents EX_INSR As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents EX_THC As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents EX_TINVAMT As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents EX_LOTH As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents EX_LOTHAMT As C1.Win.C1Input.C1NumericEdit
+End Class

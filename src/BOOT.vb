@@ -16,13 +16,13 @@ Public NotInheritable Class BOOT
     Private Sub BOOT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DRV.Text = ""
 
-        If System.IO.File.Exists("C:\EMSTEMP\EMS_MAIN.MDB") = False Then
+        If System.IO.File.Exists(System.IO.Path.Combine(Application.StartupPath, "EMSTEMP", "EMS_MAIN.MDB")) = False Then
             Beep()
             MsgBox("PADDYREP File Missing in C:\EMS Directory" & vbCrLf & _
                    "Place EMS_MAIN.MDB file in EMS Folder then Proceed....", MsgBoxStyle.Critical, "File Missing...")
             End
         End If
-        If System.IO.File.Exists("C:\EMSTEMP\EMS_MAIN.MDB") = True Then
+        If System.IO.File.Exists(System.IO.Path.Combine(Application.StartupPath, "EMSTEMP", "EMS_MAIN.MDB")) = True Then
             Dim Dbpath As String = "Provider=Microsoft.Jet.OLEDB.4.0;Persist Security Info=False;Jet OLEDB:Database Password=;Data Source=c:\EMSTEMP\EMS_MAIN.mdb"
             ' The connection is only created here, not opened.
             CNNREPX = New OleDbConnection(Dbpath)

@@ -1,5 +1,4 @@
 Imports System.Data.SqlClient
-Imports System.String
 
 Public Class COMP_SELECT
     Dim kkkk, repfile1, repfile2 As Object

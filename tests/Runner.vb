@@ -1,4 +1,4 @@
-' Runs every <Test> of this program on the UI thread and prints "N passed, N failed" last.
+' Runs every <Test> of this program (or those whose Class.Name holds the first argument) on the UI thread; prints "N passed, N failed" last.
 ' Apart(name) runs a Sub of the tests in a child process of this program, for code that ends the process.
 Imports System.Reflection
 
@@ -18,7 +18,7 @@ Public Module Runner
             Return 0
         End If
         Dim passed = 0, failed = 0
-        For Each m In FindTests()
+        For Each m In FindTests().Where(Function(x) args.Length = 0 OrElse (x.DeclaringType.Name & "." & x.Name).Contains(args(0)))
             If RunTest(m) Then
                 passed += 1
             Else

@@ -166,7 +166,6 @@ Namespace C1.Win.C1List
         Private _dataSource As Object
         Private _dataMember As String = ""
         Private _table As DataTable
-        Private _dataMode As DataModeEnum = DataModeEnum.Normal
         Private _comboStyle As ComboStyleEnum = ComboStyleEnum.DropdownCombo
         Private _autoCompletion As Boolean
         Private _columnWidth As Integer = 100
@@ -229,14 +228,8 @@ Namespace C1.Win.C1List
             End Set
         End Property
 
-        Public Property DataMode As DataModeEnum
-            Get
-                Return _dataMode
-            End Get
-            Set(value As DataModeEnum)
-                _dataMode = value
-            End Set
-        End Property
+        ''' <summary>AddItem: the list is filled by AddItem instead of DataSource.</summary>
+        Public Property DataMode As DataModeEnum = DataModeEnum.Normal
 
         Public Property ComboStyle As ComboStyleEnum
             Get

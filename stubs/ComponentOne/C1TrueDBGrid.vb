@@ -331,7 +331,10 @@ Namespace C1.Win.C1TrueDBGrid
         Public ReadOnly Property PageHeaderStyle As New GridStyle(Nothing)
         Public Property ShowProgressForm As Boolean
 
-        ''' <summary>Shows a modal PrintPreviewDialog (named "PrintPreview", listed in Application.OpenForms).</summary>
+        ''' <summary>
+        ''' Shows the preview modally, as a form named "PrintPreview" (listed in Application.OpenForms): a
+        ''' PrintPreviewDialog when a printer is installed, else the same pages drawn into images.
+        ''' </summary>
         Public Sub PrintPreview()
             Dim doc As New PrintDocument()
             doc.DocumentName = PageHeader
@@ -343,35 +346,62 @@ Namespace C1.Win.C1TrueDBGrid
                                        End Sub
             AddHandler doc.PrintPage, Sub(s, e)
                                           page += 1
-                                          nextRow = DrawPage(e, nextRow, page = 1)
+                                          nextRow = DrawPage(e.Graphics, e.MarginBounds, nextRow, page = 1)
                                           e.HasMorePages = nextRow < _grid.RowCount
                                       End Sub
-            Using dlg As New PrintPreviewDialog()
+            If doc.PrinterSettings.IsValid Then
+                Using dlg As New PrintPreviewDialog()
+                    dlg.Name = "PrintPreview"
+                    dlg.Document = doc
+                    dlg.ShowDialog()
+                End Using
+                Return
+            End If
+            ' No printer: the print preview machinery refuses to run, so the same pages (A4, 1/100 inch as
+            ' pixels, 1 inch margins) are drawn into images.
+            Dim pages As New List(Of Bitmap)
+            Dim row As Integer = 0
+            Do
+                Dim b As New Bitmap(827, 1169)
+                Using g As Graphics = Graphics.FromImage(b)
+                    g.Clear(Color.White)
+                    row = DrawPage(g, New Rectangle(100, 100, 627, 969), row, pages.Count = 0)
+                End Using
+                pages.Add(b)
+            Loop While row < _grid.RowCount
+            Using dlg As New Form()
                 dlg.Name = "PrintPreview"
-                dlg.Text = "Print Preview"
-                dlg.Document = doc
+                dlg.Text = "Print preview"
+                dlg.Size = New Size(900, 700)
+                dlg.StartPosition = FormStartPosition.CenterScreen
+                Dim panel As New FlowLayoutPanel() With {.Dock = DockStyle.Fill, .AutoScroll = True, .BackColor = SystemColors.AppWorkspace}
+                For Each b As Bitmap In pages
+                    panel.Controls.Add(New PictureBox() With {.Image = b, .Size = b.Size, .Margin = New Padding(10)})
+                Next
+                dlg.Controls.Add(panel)
                 dlg.ShowDialog()
             End Using
+            For Each b As Bitmap In pages
+                b.Dispose()
+            Next
         End Sub
 
         ''' <summary>Draws one page from row <paramref name="first"/>; returns the first row not drawn.</summary>
-        Private Function DrawPage(e As PrintPageEventArgs, first As Integer, firstPage As Boolean) As Integer
-            Dim g As Graphics = e.Graphics
-            Dim area As Rectangle = e.MarginBounds
+        Private Function DrawPage(g As Graphics, area As Rectangle, first As Integer, firstPage As Boolean) As Integer
             Dim y As Single = area.Top
             Dim cellFont As Font = _grid.Font
-            If firstPage OrElse RepeatGridHeader Then
-                If PageHeader <> "" Then
-                    Dim hf As Font = If(PageHeaderStyle.Font, cellFont)
-                    g.DrawString(PageHeader, hf, Brushes.Black, New RectangleF(area.Left, y, area.Width, hf.GetHeight(g) * 3), New StringFormat() With {.Alignment = StringAlignment.Center})
-                    y += g.MeasureString(PageHeader, hf, area.Width).Height + 6
-                End If
+            If PageHeader <> "" Then
+                Dim hf As Font = If(PageHeaderStyle.Font, cellFont)
+                g.DrawString(PageHeader, hf, Brushes.Black, New RectangleF(area.Left, y, area.Width, hf.GetHeight(g) * 3), New StringFormat() With {.Alignment = StringAlignment.Center})
+                y += g.MeasureString(PageHeader, hf, area.Width).Height + 6
             End If
             Dim cols As List(Of C1DataColumn) = _grid.ShownColumns()
             Dim lineH As Single = cellFont.GetHeight(g) + 4
             Dim bold As New Font(cellFont, FontStyle.Bold)
-            y = DrawLine(g, cols, area, y, lineH, bold, Function(c) c.Caption)
-            g.DrawLine(Pens.Black, area.Left, y, area.Right, y)
+            If firstPage OrElse RepeatGridHeader Then
+                y = DrawLine(g, cols, area, y, lineH, bold, Function(c) c.Caption)
+                g.DrawLine(Pens.Black, area.Left, y, area.Right, y)
+            End If
             Dim r As Integer = first
             While r < _grid.RowCount AndAlso y + lineH <= area.Bottom
                 If _grid.Rows(r).Visible Then
@@ -418,6 +448,8 @@ Namespace C1.Win.C1TrueDBGrid
         Private _lastRow As Integer = -1
         Private _lastCol As Integer = -1
         Private _rowHeight As Integer
+        Private _enterFrom As Point
+        Private _enterPending As Boolean
 
         Public Sub New()
             AutoGenerateColumns = False
@@ -579,20 +611,39 @@ Namespace C1.Win.C1TrueDBGrid
             RaiseEvent RowColChange(Me, args)
         End Sub
 
-        ''' <summary>Enter moves to the next cell (the next row's first cell after the last column), after KeyDown has had its say.</summary>
-        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
-            If keyData = Keys.Enter AndAlso CurrentCell IsNot Nothing Then
+        ''' <summary>
+        ''' Enter commits the cell, raises KeyDown, then moves to the next cell (the next row's first cell after
+        ''' the last column) unless a KeyDown handler has moved the cursor or handled the key.
+        ''' </summary>
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            If e.KeyData = Keys.Enter Then
                 EndEdit()
-                Dim before As Point = CurrentCellAddress
-                Dim ke As New KeyEventArgs(keyData)
-                OnKeyDown(ke)
-                If Not ke.Handled AndAlso CurrentCellAddress = before Then
-                    If before.X < MyBase.Columns.Count - 1 Then
-                        MoveTo(before.Y, before.X + 1)
-                    Else
-                        MoveTo(before.Y + 1, 0)
-                    End If
+                _enterFrom = CurrentCellAddress
+                _enterPending = True
+            End If
+            MyBase.OnKeyDown(e)
+        End Sub
+
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If e.KeyData <> Keys.Enter Then Return MyBase.ProcessDataGridViewKey(e)
+            If Not _enterPending Then
+                OnKeyDown(e)
+                Return True
+            End If
+            _enterPending = False
+            If Not e.Handled AndAlso CurrentCellAddress = _enterFrom AndAlso _enterFrom.X >= 0 Then
+                If _enterFrom.X < MyBase.Columns.Count - 1 Then
+                    MoveTo(_enterFrom.Y, _enterFrom.X + 1)
+                Else
+                    MoveTo(_enterFrom.Y + 1, 0)
                 End If
+            End If
+            Return True
+        End Function
+
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            If keyData = Keys.Enter Then
+                OnKeyDown(New KeyEventArgs(keyData))
                 Return True
             End If
             Return MyBase.ProcessDialogKey(keyData)

@@ -29,7 +29,13 @@ Public Module Program
         End Try
         Dim port = DirectCast(listener.LocalEndpoint, IPEndPoint).Port
 
-        Dim udp As New UdpClient(New IPEndPoint(IPAddress.Loopback, 1434))
+        Dim udp As UdpClient
+        Try
+            udp = New UdpClient(New IPEndPoint(IPAddress.Loopback, 1434))
+        Catch ex As SocketException
+            Console.Error.WriteLine("SqlServer: UDP 127.0.0.1:1434 is taken (is another stand-in running?): " & ex.Message)
+            Return 1
+        End Try
         Dim browser As New Thread(Sub() AnswerSsrp(udp, port)) With {.IsBackground = True}
         browser.Start()
         Console.WriteLine("SqlServer: instance " & Instance & " on 127.0.0.1 tcp " & port & " (ssrp udp 1434); schemas " & schemaFolder & "; data " & dataFolder)

@@ -24,6 +24,7 @@ Friend Class Session
     Public Database As String
     Public InTran As Boolean
     Public TranId As Long
+    Private CatalogueVersion As Long = -1
 
     ' Opens database name (EXPORT4, MASTER) in dataFolder, creating it from schemaFolder\name.sql first.
     Public Sub Open(name As String, dataFolder As String, schemaFolder As String)
@@ -154,8 +155,19 @@ Friend Class Session
 
     ' A SQLite command for toks, with the parameters it names bound; the catalogue tables refreshed if it reads them.
     Private Function Command(toks As List(Of Tok)) As SqliteCommand
-        If toks.Any(Function(t) t.IsWord("SYSOBJECTS")) Then RefreshSysObjects()
-        If toks.Any(Function(t) t.IsWord("INFORMATION_SCHEMA_COLUMNS")) Then RefreshColumns()
+        If toks.Any(Function(t) t.IsWord("SYSOBJECTS", "INFORMATION_SCHEMA_COLUMNS")) Then
+            ' The catalogue tables are filled again only after the schema has changed.
+            Dim version As Long
+            Using v As New SqliteCommand("PRAGMA main.schema_version", Cnn)
+                version = Convert.ToInt64(v.ExecuteScalar())
+            End Using
+            If version <> CatalogueVersion Then
+                RefreshSysObjects()
+                RefreshColumns()
+                CatalogueVersion = version
+            End If
+        End If
+        toks = DateComparisons(toks)
         Dim cmd As New SqliteCommand(Join(toks), Cnn)
         For Each name In toks.Where(Function(t) t.Kind = TokKind.Param).Select(Function(t) t.Text).Distinct()
             Dim v As Object = Nothing
@@ -163,6 +175,37 @@ Friend Class Session
             cmd.Parameters.AddWithValue(name, ToSqlite(v))
         Next
         Return cmd
+    End Function
+
+    ' A text literal or parameter compared with a datetime column is read as a datetime, as SQL Server does.
+    Private Function DateComparisons(toks As List(Of Tok)) As List(Of Tok)
+        Dim ops = {"=", "<>", "!=", "<", ">", "<=", ">="}
+        If Not toks.Any(Function(t) t.Kind = TokKind.Sym AndAlso ops.Contains(t.Text)) Then Return toks
+        Dim dates As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+        For k = 1 To toks.Count - 1
+            If toks(k).IsName AndAlso toks(k - 1).IsWord("FROM", "JOIN", "UPDATE", "INTO") Then
+                Try
+                    For Each c In ColumnTypes(toks(k).Text)
+                        If ColType.Parse(c.Value).Kind = WireKind.DateTime Then dates.Add(c.Key)
+                    Next
+                Catch ex As TSqlException
+                End Try
+            End If
+        Next
+        If dates.Count = 0 Then Return toks
+        Dim out As New List(Of Tok)(toks)
+        For k = out.Count - 2 To 1 Step -1
+            If out(k).Kind <> TokKind.Sym OrElse Not ops.Contains(out(k).Text) Then Continue For
+            For Each pair In {New Integer() {k - 1, k + 1}, New Integer() {k + 1, k - 1}}
+                Dim col = out(pair(0)), other = out(pair(1))
+                If col.IsName AndAlso dates.Contains(col.Text) AndAlso (other.Kind = TokKind.Param OrElse other.Kind = TokKind.Str) Then
+                    out.RemoveAt(pair(1))
+                    out.InsertRange(pair(1), Wrap(New List(Of Tok) From {other}, "datetime"))
+                    Exit For
+                End If
+            Next
+        Next
+        Return out
     End Function
 
     Private Shared Function ToSqlite(v As Object) As Object

@@ -397,6 +397,8 @@ Friend Class TdsConnection
                 number = 515 : message = "Cannot insert the value NULL into column '" & message.Substring(message.LastIndexOf(":"c) + 1).Trim() & "'; column does not allow nulls."
             ElseIf message.Contains("syntax error") Then
                 number = 102 : message = "Incorrect syntax: " & message
+            ElseIf message.Contains("duplicate column name") Then
+                number = 2705 : message = "Column names in each table must be unique. Column name '" & message.Substring(message.LastIndexOf(":"c) + 1).Trim() & "' is specified more than once."
             ElseIf message.Contains("already exists") Then
                 number = 2714 : message = "There is already an object named that in the database: " & message
             End If

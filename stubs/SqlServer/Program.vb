@@ -22,6 +22,7 @@ Public Module Program
         Dim listener As TcpListener
         Try
             listener = New TcpListener(IPAddress.Loopback, PreferredPort)
+            listener.ExclusiveAddressUse = True
             listener.Start()
         Catch ex As SocketException
             listener = New TcpListener(IPAddress.Loopback, 0)
@@ -31,7 +32,9 @@ Public Module Program
 
         Dim udp As UdpClient
         Try
-            udp = New UdpClient(New IPEndPoint(IPAddress.Loopback, 1434))
+            udp = New UdpClient(AddressFamily.InterNetwork)
+            udp.ExclusiveAddressUse = True
+            udp.Client.Bind(New IPEndPoint(IPAddress.Loopback, 1434))
         Catch ex As SocketException
             Console.Error.WriteLine("SqlServer: UDP 127.0.0.1:1434 is taken (is another stand-in running?): " & ex.Message)
             Return 1

@@ -108,7 +108,7 @@ Friend Class ColType
                     r = System.Convert.ToInt64(v, inv)
                 End If
                 Dim lim = If(Size = 8, Long.MaxValue, If(Size = 4, CLng(Integer.MaxValue), If(Size = 2, 32767L, 255L)))
-                If r > lim OrElse r < If(Size = 1, 0L, -lim - 1) Then Throw New TSqlException(8115, "Arithmetic overflow error converting expression to data type " & BaseName & ".")
+                If Not reading AndAlso (r > lim OrElse r < If(Size = 1, 0L, -lim - 1)) Then Throw New TSqlException(8115, "Arithmetic overflow error converting expression to data type " & BaseName & ".")
                 Return r
             Case WireKind.Float
                 If TypeOf v Is String Then
@@ -131,7 +131,7 @@ Friend Class ColType
                     d = System.Convert.ToDecimal(v, inv)
                 End If
                 d = Math.Round(d, Math.Min(Scale, 28), MidpointRounding.AwayFromZero)
-                If Precision - Scale < 29 AndAlso Math.Abs(d) >= CDec(Math.Pow(10, Precision - Scale)) Then Throw New TSqlException(8115, "Arithmetic overflow error converting nvarchar to data type numeric.")
+                If Not reading AndAlso Precision - Scale < 29 AndAlso Math.Abs(d) >= CDec(Math.Pow(10, Precision - Scale)) Then Throw New TSqlException(8115, "Arithmetic overflow error converting nvarchar to data type numeric.")
                 Return d
         End Select
     End Function

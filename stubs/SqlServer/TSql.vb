@@ -1,5 +1,4 @@
 ' SQL Server stand-in: reads T-SQL text (tokens, statements, IF/BEGIN/END) and writes the SQLite text that does the same.
-Imports System.Globalization
 
 Friend Enum TokKind
     Word

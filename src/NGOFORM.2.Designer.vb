@@ -120,7 +120,7 @@ Partial Class NGOFORM
         Me.CSD.Calendar.Font = New System.Drawing.Font("Tahoma", 8.0!)
         Me.CSD.Calendar.VisualStyle = C1.Win.C1Input.VisualStyle.Office2007Blue
         Me.CSD.Calendar.VisualStyleBaseStyle = C1.Win.C1Input.VisualStyle.Office2007Blue
-        Me.CSD.CustomFormat = "dd/mm/yyyy"
+        Me.CSD.CustomFormat = "dd/MM/yyyy"
         Me.CSD.DisplayFormat.EmptyAsNull = True
         Me.CSD.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.CustomFormat
         Me.CSD.DisplayFormat.Inherit = CType(204, C1.Win.C1Input.FormatInfoInheritFlags)
@@ -258,7 +258,7 @@ Partial Class NGOFORM
         Me.DUD.BorderColor = System.Drawing.SystemColors.WindowFrame
         Me.DUD.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.DUD.Calendar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.DUD.CustomFormat = "dd/mm/yyyy"
+        Me.DUD.CustomFormat = "dd/MM/yyyy"
         Me.DUD.DisplayFormat.EmptyAsNull = True
         Me.DUD.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.CustomFormat
         Me.DUD.DisplayFormat.Inherit = CType(204, C1.Win.C1Input.FormatInfoInheritFlags)
@@ -558,7 +558,7 @@ Partial Class NGOFORM
         Me.RDT.Calendar.Font = New System.Drawing.Font("Tahoma", 8.0!)
         Me.RDT.Calendar.VisualStyle = C1.Win.C1Input.VisualStyle.Office2007Blue
         Me.RDT.Calendar.VisualStyleBaseStyle = C1.Win.C1Input.VisualStyle.Office2007Blue
-        Me.RDT.CustomFormat = "dd/mm/yyyy"
+        Me.RDT.CustomFormat = "dd/MM/yyyy"
         Me.RDT.DisplayFormat.EmptyAsNull = True
         Me.RDT.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.CustomFormat
         Me.RDT.DisplayFormat.Inherit = CType(204, C1.Win.C1Input.FormatInfoInheritFlags)
@@ -608,7 +608,7 @@ Partial Class NGOFORM
         Me.EFD.BorderColor = System.Drawing.SystemColors.WindowFrame
         Me.EFD.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.EFD.Calendar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.EFD.CustomFormat = "dd/mm/yyyy"
+        Me.EFD.CustomFormat = "dd/MM/yyyy"
         Me.EFD.DisplayFormat.EmptyAsNull = True
         Me.EFD.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.CustomFormat
         Me.EFD.DisplayFormat.Inherit = CType(204, C1.Win.C1Input.FormatInfoInheritFlags)

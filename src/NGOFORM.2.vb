@@ -152,7 +152,7 @@ Partial Public Class NGOFORM
 
         XY = 1
         If Len(Trim(DUD.Text)) = 0 Then GoTo AA2
-        XY = DUD.Value - FBND.Value
+        XY = DateDiff(DateInterval.Day, FBND.Value, DUD.Value)
 AA2:
         ' XY is the day count from the bank negotiation date to the due date. It falls back to 1
         ' when no due date is entered, so the division always has a divisor.
@@ -189,8 +189,8 @@ AA2:
         ' because DUD_TextChanged does nothing.
         XY = 1
         If Len(Trim(EFD.Text)) = 0 Then GoTo AA2
-        DUD.Value = EFD.Value + NOD.Value
-        XY = DUD.Value - FBND.Value
+        DUD.Value = DateAdd(DateInterval.Day, NOD.Value, EFD.Value)
+        XY = DateDiff(DateInterval.Day, FBND.Value, DUD.Value)
 AA2:
         BI.Value = (TAMTR.Value * ROI.Value / 100) / XY * 365
     End Sub
@@ -200,7 +200,7 @@ AA2:
         ' unchanged.
         If IsDBNull(EFD.Value) = True Then Exit Sub
         If Len(Trim(EFD.Value)) = 0 Then Exit Sub
-        DUD.Value = Val(EFD.Value) + Val(NOD.Value)
+        DUD.Value = DateAdd(DateInterval.Day, Val(NOD.Value), EFD.Value)
     End Sub
 
     Private Sub DUD_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DUD.TextChanged
@@ -210,7 +210,7 @@ AA2:
     Private Sub ROI_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ROI.TextChanged
         XY = 1
         If Len(Trim(DUD.Text)) = 0 Then GoTo AA2
-        XY = Val(DUD.Value) - Val(FBND.Value)
+        XY = DateDiff(DateInterval.Day, FBND.Value, DUD.Value)
 AA2:
         BI.Value = (TAMTR.Value * ROI.Value / 100) / XY * 365
     End Sub

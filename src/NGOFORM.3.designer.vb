@@ -392,7 +392,7 @@ Partial Class NGOFORM
         Me.FBND.Calendar.Font = New System.Drawing.Font("Tahoma", 8.0!)
         Me.FBND.Calendar.VisualStyle = C1.Win.C1Input.VisualStyle.Office2007Blue
         Me.FBND.Calendar.VisualStyleBaseStyle = C1.Win.C1Input.VisualStyle.Office2007Blue
-        CType(Me.FBND, C1.Win.C1Input.C1TextBox).CustomFormat = "dd/mm/yyyy"
+        CType(Me.FBND, C1.Win.C1Input.C1TextBox).CustomFormat = "dd/MM/yyyy"
         CType(Me.FBND, C1.Win.C1Input.C1TextBox).DisplayFormat.EmptyAsNull = True
         CType(Me.FBND, C1.Win.C1Input.C1TextBox).DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.CustomFormat
         CType(Me.FBND, C1.Win.C1Input.C1TextBox).DisplayFormat.Inherit = CType((((C1.Win.C1Input.FormatInfoInheritFlags.CustomFormat Or C1.Win.C1Input.FormatInfoInheritFlags.NullText) _
@@ -633,7 +633,7 @@ Partial Class NGOFORM
         Me.brcd.Calendar.Font = New System.Drawing.Font("Tahoma", 8.0!)
         Me.brcd.Calendar.VisualStyle = C1.Win.C1Input.VisualStyle.Office2007Blue
         Me.brcd.Calendar.VisualStyleBaseStyle = C1.Win.C1Input.VisualStyle.Office2007Blue
-        CType(Me.brcd, C1.Win.C1Input.C1TextBox).CustomFormat = "dd/mm/yyyy"
+        CType(Me.brcd, C1.Win.C1Input.C1TextBox).CustomFormat = "dd/MM/yyyy"
         CType(Me.brcd, C1.Win.C1Input.C1TextBox).DisplayFormat.EmptyAsNull = True
         CType(Me.brcd, C1.Win.C1Input.C1TextBox).DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.CustomFormat
         CType(Me.brcd, C1.Win.C1Input.C1TextBox).DisplayFormat.Inherit = CType((((C1.Win.C1Input.FormatInfoInheritFlags.CustomFormat Or C1.Win.C1Input.FormatInfoInheritFlags.NullText) _

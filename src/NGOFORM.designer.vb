@@ -575,7 +575,7 @@ Partial Class NGOFORM
         Me.LED.Calendar.Font = New System.Drawing.Font("Tahoma", 8.0!)
         Me.LED.Calendar.VisualStyle = C1.Win.C1Input.VisualStyle.Office2007Blue
         Me.LED.Calendar.VisualStyleBaseStyle = C1.Win.C1Input.VisualStyle.Office2007Blue
-        Me.LED.CustomFormat = "dd/mm/yyyy"
+        Me.LED.CustomFormat = "dd/MM/yyyy"
         Me.LED.DisplayFormat.EmptyAsNull = True
         Me.LED.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.CustomFormat
         Me.LED.DisplayFormat.Inherit = CType(204, C1.Win.C1Input.FormatInfoInheritFlags)
@@ -657,7 +657,7 @@ Partial Class NGOFORM
         Me.SBD.Calendar.Font = New System.Drawing.Font("Tahoma", 8.0!)
         Me.SBD.Calendar.VisualStyle = C1.Win.C1Input.VisualStyle.Office2007Blue
         Me.SBD.Calendar.VisualStyleBaseStyle = C1.Win.C1Input.VisualStyle.Office2007Blue
-        Me.SBD.CustomFormat = "dd/mm/yyyy"
+        Me.SBD.CustomFormat = "dd/MM/yyyy"
         Me.SBD.DisplayFormat.EmptyAsNull = True
         Me.SBD.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.CustomFormat
         Me.SBD.DisplayFormat.Inherit = CType(204, C1.Win.C1Input.FormatInfoInheritFlags)

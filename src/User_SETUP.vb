@@ -15,7 +15,7 @@ Public Class USER_SETUP
             .ComboStyle = ComboStyleEnum.DropdownList
         End With
         UPICK()
-        Dim PIC1 As String = Application.StartupPath + ("\MEG\UGROUP.PNG")
+        Dim PIC1 As String = IO.Path.Combine(Application.StartupPath, "MEG", "UGROUP.PNG")
         C1PictureBox1.Image = Image.FromFile(PIC1)
     End Sub
 #Region "Update"

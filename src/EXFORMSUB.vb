@@ -1,7 +1,7 @@
 Partial Public Class EXForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub EXForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EXForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         IGRID.Columns.Add(New C1.Win.C1TrueDBGrid.C1DataColumn(0, GetType(Int32)))
         IGRID.Columns.Add(New C1.Win.C1TrueDBGrid.C1DataColumn(1, GetType(String)))
         IGRID.Columns.Add(New C1.Win.C1TrueDBGrid.C1DataColumn(2, GetType(String)))

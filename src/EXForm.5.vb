@@ -12,10 +12,10 @@ Partial Public Class EXForm
         If Len(Trim(EXSC.Text)) <> 0 And EXSCN.Value <> 0 Then
 
             ' These copies, not the original controls, are what get passed as date parameters
-            ' below.
+            ' below; the APEDA date goes from its own box.
             XRCVD.Value = RCVD.Value
             BRCVD.Value = EX_BLDT.Value
-            LRCVD.Value = EX_RCACDT.Value
+            LRCVD.Value = EX_LCVD.Value
             SRCVD.Value = EX_SHPV.Value
             ' Slot 0 of each array is never filled, because the counters are incremented before
             ' each store. Item rows use slots 1 to 100, container rows 1 to 200 and document-set
@@ -135,7 +135,7 @@ Partial Public Class EXForm
                 EX_AGNTADD.Text, EX_LCAB.Text, EX_LCABADD.Text, EX_PTERM.Text, EX_DRAFT1.Text, EX_DRAFT2.Text, EX_DOINV.Text, EX_DOCOO.Text, EX_BLINS.Text, EX_LCAMT.Value, _
                 EX_AGNTCOM.Value, EX_CUR.Text, EX_LCW.Text, EX_SHIPM.Text, EX_SHIPL.Text, EX_SHIPLADD.Text, EX_NOAPOD.Text, EX_NOAPODADD.Text, EX_NOCA.Text, EX_NOCAADD.Text, _
                 EX_PCBY.Text, EX_PORBP.Text, EX_VLNO.Text, EX_POLD.Text, EX_POD.Text, EX_FDEST.Text, EX_COOG.Text, EX_COFD.Text, EX_BLNO.Text, BRCVD.Value, _
-                EX_GRFN.Text, EX_NOCT.Value, EX_FR.Value, EX_THC.Value, EX_TINVAMT.Value, EX_RCACNO.Text, LRCVD.Text, EX_RCACQ.Value)
+                EX_GRFN.Text, EX_NOCT.Value, EX_FR.Value, EX_THC.Value, EX_TINVAMT.Value, EX_RCACNO.Text, EX_RCACDT.Value, EX_RCACQ.Value)
             CSQLQ.ExecuteNonQuery()
             SQLT1.Commit()
             SQLCNN.Close()

@@ -368,7 +368,7 @@ Public Class DOCPRNCHK
                     ' MVALS must grow and shrink together and stay in the same order. The ten
                     ' totals bind by position to [T_DESC] through [TOTAMT], and a108 lands in
                     ' [INS_FOR_REMIT].
-                    PCMD = "INSERT INTO EMS_MAIN ([INV_NO],[INV_DATE],[LC_ORDER_NO],[EXPORTER_REF],[EXPORTER],[EXPORTER_ADD],[BUYER_NAME],[BUYER_ADD],[CONSI_NAME],[CONSI_ADD],[NOTIFY_1],[NOTIFY_1_ADD],[NOTIFY_2],[NOTIFY_2_ADD],[LC_OP_BANK_NAME],[LC_OP_BANK_ADD],[AGENT_NAME],[AGENT_ADD],[LC_ADV_BANK_NAME],[LC_ADV_BANK_ADD],[PAYMENT_TERM],[DRAFT1],[DRAFT2],[DECL_ON_INV],[DECL_C_ORIGIN],[BL_INST],[LC_AMOUNT],[AGENT_COM_RATE],[CURRENCY_TYPE],[LC_WEIGHT_TEXT],[SHIP_MARK],[SHIP_LINE_NAME],[SHIP_LINE_ADD],[PORT_AGENT_NAME],[PORT_AGENT_ADD],[CLR_AGENT_NAME],[CLR_AGENT_ADD],[PRE_CARRAGE_BY],[PLACE_OF_RCPT],[VESSEL_NO],[PORT_OF_LOADING],[PORT_OF_DISCHARGE],[FINAL_DESTINATION],[COUNTRY_OF_ORIGIN],[FINAL_DEST],[BL_NO],[BL_DATE],[GR_FORM_NO],[NO_OF_CONT],[FREIGHT_RATE],[THC],[INV_AMOUNT],[FRT_CONV_RATE],[FRT_AMT_DOL],[FRT_AMT_RS],[SHIPPING_BILL_NO],[CUSTOM_SECURITY_NO],[MOISTURE],[BROKEN],[DAMAGE],[OTHERGRAIN],[LENGTHH],[LBRATIO],[bef_1],[bef_2],[bef_3],[bef_4],[ins_comp_name],[ins_comp_add],[ins_polno],[T_DESC],[T_PACK],[TBAGS],[NTBAGS],[GTBAGS],[TRBAGS],[TGWT],[TNWT],[TTWT],[TOTAMT],[ADV_AMT],[LOTH_TXT],[LOTH_AMT],[CONSI_TYPE],[INS_RATE],[INS_AMT_DOL],[INS_FOR_REMIT]) Values (" & String.Join(",", Enumerable.Repeat("?", MVALS.Length)) & ")"
+                    PCMD = "INSERT INTO EMS_MAIN ([INV_NO],[INV_DATE],[LC_ORDER_NO],[EXPORTER_REF],[EXPORTER],[EXPORTER_ADD],[BUYER_NAME],[BUYER_ADD],[CONSI_NAME],[CONSI_ADD],[NOTIFY_1],[NOTIFY_1_ADD],[NOTIFY_2],[NOTIFY_2_ADD],[LC_OP_BANK_NAME],[LC_OP_BANK_ADD],[AGENT_NAME],[AGENT_ADD],[LC_ADV_BANK_NAME],[LC_ADV_BANK_ADD],[PAYMENT_TERM],[DRAFT1],[DRAFT2],[DECL_ON_INV],[DECL_C_ORIGIN],[BL_INST],[LC_AMOUNT],[AGENT_COM_RATE],[CURRENCY_TYPE],[LC_WEIGHT_TEXT],[SHIP_MARK],[SHIP_LINE_NAME],[SHIP_LINE_ADD],[PORT_AGENT_NAME],[PORT_AGENT_ADD],[CLR_AGENT_NAME],[CLR_AGENT_ADD],[PRE_CARRAGE_BY],[PLACE_OF_RCPT],[VESSEL_NO],[PORT_OF_LOADING],[PORT_OF_DISCHARGE],[FINAL_DESTINATION],[COUNTRY_OF_ORIGIN],[FINAL_DEST],[BL_NO],[BL_DATE],[GR_FORM_NO],[NO_OF_CONT],[FREIGHT_RATE],[THC],[INV_AMOUNT],[FRT_CONV_RATE],[FRT_AMT_DOL],[FRT_AMT_RS],[SHIPPING_BILL_NO],[CUSTOM_SECURITY_NO],[MOISTURE],[BROKEN],[DAMAGE],[OTHERGRAIN],[LENGTHH],[LBRATIO],[bef_1],[bef_2],[bef_3],[bef_4],[ins_comp_name],[ins_comp_add],[ins_polno],[T_DESC],[T_PACK],[TBAGS],[NTBAGS],[GTBAGS],[TRBAGS],[TNWT],[TGWT],[TTWT],[TOTAMT],[ADV_AMT],[LOTH_TXT],[LOTH_AMT],[CONSI_TYPE],[INS_RATE],[INS_AMT_DOL],[INS_FOR_REMIT]) Values (" & String.Join(",", Enumerable.Repeat("?", MVALS.Length)) & ")"
                     Dim PCNTCMD As New OleDbDataAdapter(PCMD, CNNREPX)
                     AddParams(PCNTCMD.SelectCommand, MVALS)
                     Dim PCNTDS As New DataSet
@@ -806,7 +806,7 @@ Public Class DOCPRNCHK
             ' the index far below the 232 images.
             IMGX = NRW11XR
             If NRW11XR > 9 Then
-                IMGX = Math.Round(NRW11XR / 2)
+                IMGX = CInt(Math.Round(NRW11XR / 2))
             End If
             newTile.BackColor = Color.Green
             newTile.HorizontalSize = 2
@@ -829,7 +829,7 @@ Public Class DOCPRNCHK
             newTile.Image = ImageList1.Images(IMGX)
             IMGX = NRW11XR
             If NRW11XR > 9 Then
-                IMGX = Math.Round(NRW11XR / 2)
+                IMGX = CInt(Math.Round(NRW11XR / 2))
             End If
             newTile.BackColor = Color.GreenYellow
             newTile.ForeColor = Color.Black
@@ -851,7 +851,7 @@ Public Class DOCPRNCHK
             newTile.Image = ImageList1.Images(IMGX)
             IMGX = NRW11XR
             If NRW11XR > 9 Then
-                IMGX = Math.Round(NRW11XR / 2)
+                IMGX = CInt(Math.Round(NRW11XR / 2))
             End If
             newTile.BackColor = Color.DarkKhaki
             newTile.ForeColor = Color.Black
@@ -873,7 +873,7 @@ Public Class DOCPRNCHK
             newTile.Image = ImageList1.Images(IMGX)
             IMGX = NRW11XR
             If NRW11XR > 9 Then
-                IMGX = Math.Round(NRW11XR / 2)
+                IMGX = CInt(Math.Round(NRW11XR / 2))
             End If
             newTile.BackColor = Color.BurlyWood
             newTile.ForeColor = Color.Black
@@ -895,7 +895,7 @@ Public Class DOCPRNCHK
             newTile.Image = ImageList1.Images(IMGX)
             IMGX = NRW11XR
             If NRW11XR > 9 Then
-                IMGX = Math.Round(NRW11XR / 2)
+                IMGX = CInt(Math.Round(NRW11XR / 2))
             End If
             newTile.BackColor = Color.DarkKhaki
             newTile.ForeColor = Color.Black

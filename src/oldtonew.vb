@@ -298,15 +298,15 @@ Public Class oldtonew
                         ' EXPORT_MAINBIL. A slot with a blank description produces no row. For
                         ' example, DESC_1 and DESC_3 filled with DESC_2 blank gives two rows,
                         ' numbered 1 and 3.
-                        If Len(Trim(IT_DESC)) <> 0 Then
+                        If Len(Trim(IT_DESC & "")) <> 0 Then
                             SQLSTAT = "INSERT INTO EXPORT_ITEM ([EXPORT_COMP_CODE],[IT_DESC],[IT_PACK],[IT_NO_OF_BAGS],[IT_NET_WT_PER_BAG],[IT_GROSS_WT_PER_BAG],[IT_TARE_WT_PER_BAG],[IT_NET_WT],[IT_GROSS_WT],[IT_TARE_WT],[IT_RATE],[IT_AMOUNT],[EXPORT_SER],[EXPORT_SCN],[EXPORT_MAINBIL],[IT_SRL]) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,'',0,@p12,1)"
                             Dim cmd4 As New SqlClient.SqlCommand(SQLSTAT, SQLCNN) : AddParams(cmd4, New Object() {OLDCODE, IT_DESC & "", PACK_1 & "", NO_OF_BAGS_1, NET_WT_PER_BAG_1, GROSS_WT_PER_BAG_1, TARE_WT_PER_BAG_1, NET_WT_1, GROSS_WT_1, TARE_WT_1, RATE_1, AMOUNT_1, INV_NO & ""}) : SQLCNN.Open() : cmd4.ExecuteNonQuery() : SQLCNN.Close()
                         End If
-                        If Len(Trim(IT_DESC_2)) <> 0 Then
+                        If Len(Trim(IT_DESC_2 & "")) <> 0 Then
                             SQLSTAT = "INSERT INTO EXPORT_ITEM ([EXPORT_COMP_CODE],[IT_DESC],[IT_PACK],[IT_NO_OF_BAGS],[IT_NET_WT_PER_BAG],[IT_GROSS_WT_PER_BAG],[IT_TARE_WT_PER_BAG],[IT_NET_WT],[IT_GROSS_WT],[IT_TARE_WT],[IT_RATE],[IT_AMOUNT],[EXPORT_SER],[EXPORT_SCN],[EXPORT_MAINBIL],[IT_SRL]) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,'',0,@p12,2)"
                             Dim cmd4 As New SqlClient.SqlCommand(SQLSTAT, SQLCNN) : AddParams(cmd4, New Object() {OLDCODE, IT_DESC_2 & "", PACK_2 & "", NO_OF_BAGS_2, NET_WT_PER_BAG_2, GROSS_WT_PER_BAG_2, TARE_WT_PER_BAG_2, NET_WT_2, GROSS_WT_2, TARE_WT_2, RATE_2, AMOUNT_2, INV_NO & ""}) : SQLCNN.Open() : cmd4.ExecuteNonQuery() : SQLCNN.Close()
                         End If
-                        If Len(Trim(IT_DESC_3)) <> 0 Then
+                        If Len(Trim(IT_DESC_3 & "")) <> 0 Then
                             SQLSTAT = "INSERT INTO EXPORT_ITEM ([EXPORT_COMP_CODE],[IT_DESC],[IT_PACK],[IT_NO_OF_BAGS],[IT_NET_WT_PER_BAG],[IT_GROSS_WT_PER_BAG],[IT_TARE_WT_PER_BAG],[IT_NET_WT],[IT_GROSS_WT],[IT_TARE_WT],[IT_RATE],[IT_AMOUNT],[EXPORT_SER],[EXPORT_SCN],[EXPORT_MAINBIL],[IT_SRL]) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,'',0,@p12,3)"
                             Dim cmd4 As New SqlClient.SqlCommand(SQLSTAT, SQLCNN) : AddParams(cmd4, New Object() {OLDCODE, IT_DESC_3 & "", PACK_3 & "", NO_OF_BAGS_3, NET_WT_PER_BAG_3, GROSS_WT_PER_BAG_3, TARE_WT_PER_BAG_3, NET_WT_3, GROSS_WT_3, TARE_WT_3, RATE_3, AMOUNT_3, INV_NO & ""}) : SQLCNN.Open() : cmd4.ExecuteNonQuery() : SQLCNN.Close()
                         End If

@@ -6,7 +6,7 @@ Public Class COMP_ADD
     Private Sub COMP_ADD_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
-        Me.MdiParent = MDIMAIN
+        If IsFormOpen("MDIMAIN") Then Me.MdiParent = MDIMAIN
         KKKK = DRVX + "\JMKEMS\EXPORT4.MDF"
         CNNREP1 = New SqlConnection("SERVER=SQLNCLI10;AttachDBFileName=" & KKKK & ";Data Source=" & DATA_sRV & ";Uid=sa; Pwd=" & "YOUR_DB_PASSWORD" & ";")
         cnnq = New SqlConnection("Server=" & DATA_sRV & ";Database=Master;Uid=sa; Pwd=" & "YOUR_DB_PASSWORD" & ";")

@@ -153,7 +153,7 @@ Public Class MDIMAIN
     End Sub
 
     Private Sub SoftwareSETUPToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SoftwareSETUPToolStripMenuItem.Click
-        SETUPFILE.Show()
+        mmcode = 3 : NEWLoginForm.Show()
     End Sub
 
     Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem4.Click

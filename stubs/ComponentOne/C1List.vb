@@ -329,7 +329,7 @@ Namespace C1.Win.C1List
                 If i >= 0 Then
                     If SelectedIndex <> i Then SelectedIndex = i
                     If MyBase.Text <> CStr(Items(i)) Then MyBase.Text = CStr(Items(i))
-                ElseIf DropDownStyle <> ComboBoxStyle.DropDownList Then
+                ElseIf DropDownStyle <> ComboBoxStyle.DropDownList OrElse String.IsNullOrEmpty(value) Then
                     If SelectedIndex <> -1 Then SelectedIndex = -1
                     MyBase.Text = value
                 End If

@@ -342,12 +342,7 @@ Friend Class Session
 
     Private Shared Function Wrap(expr As List(Of Tok), decl As String) As List(Of Tok)
         If String.IsNullOrEmpty(decl) Then Return expr
-        Dim r As New List(Of Tok) From {New Tok(TokKind.Word, "TSQL_CV"), New Tok(TokKind.Sym, "(")}
-        r.AddRange(expr)
-        r.Add(New Tok(TokKind.Sym, ","))
-        r.Add(New Tok(TokKind.Str, decl))
-        r.Add(New Tok(TokKind.Sym, ")"))
-        Return r
+        Return ConvertCall(expr, decl)
     End Function
 
     ' INSERT [INTO] t [(cols)] VALUES (...),...: each value converted into its column's type.

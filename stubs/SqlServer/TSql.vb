@@ -66,39 +66,11 @@ Friend Module TSql
                 i = If(e < 0, n, e + 2)
             ElseIf c = "'"c OrElse ((c = "N"c OrElse c = "n"c) AndAlso i + 1 < n AndAlso sql(i + 1) = "'"c) Then
                 If c <> "'"c Then i += 1
-                Dim sb As New StringBuilder
-                i += 1
-                While i < n
-                    If sql(i) = "'"c Then
-                        If i + 1 < n AndAlso sql(i + 1) = "'"c Then
-                            sb.Append("'"c) : i += 2
-                        Else
-                            Exit While
-                        End If
-                    Else
-                        sb.Append(sql(i)) : i += 1
-                    End If
-                End While
-                If i >= n Then Throw New TSqlException(105, "Unclosed quotation mark after the character string '" & sb.ToString() & "'.")
-                i += 1
-                toks.Add(New Tok(TokKind.Str, sb.ToString()))
+                Dim text = ReadQuoted(sql, i, "'"c)
+                If i > n Then Throw New TSqlException(105, "Unclosed quotation mark after the character string '" & text & "'.")
+                toks.Add(New Tok(TokKind.Str, text))
             ElseIf c = "["c OrElse c = """"c Then
-                Dim close = If(c = "["c, "]"c, """"c)
-                Dim sb As New StringBuilder
-                i += 1
-                While i < n
-                    If sql(i) = close Then
-                        If i + 1 < n AndAlso sql(i + 1) = close Then
-                            sb.Append(close) : i += 2
-                        Else
-                            Exit While
-                        End If
-                    Else
-                        sb.Append(sql(i)) : i += 1
-                    End If
-                End While
-                i += 1
-                toks.Add(New Tok(TokKind.Quoted, sb.ToString()))
+                toks.Add(New Tok(TokKind.Quoted, ReadQuoted(sql, i, If(c = "["c, "]"c, """"c))))
             ElseIf c = "@"c Then
                 Dim s = i
                 i += 1
@@ -288,7 +260,24 @@ Friend Module TSql
         Return out
     End Function
 
-    Private Function ConvertCall(expr As List(Of Tok), typ As String) As List(Of Tok)
+    ' The text quoted from sql(i) up to its closing mark, a doubled mark standing for one; i ends past the close (past the end when there is none).
+    Private Function ReadQuoted(sql As String, ByRef i As Integer, close As Char) As String
+        Dim sb As New StringBuilder
+        i += 1
+        While i < sql.Length
+            If sql(i) <> close Then
+                sb.Append(sql(i)) : i += 1
+            ElseIf i + 1 < sql.Length AndAlso sql(i + 1) = close Then
+                sb.Append(close) : i += 2
+            Else
+                Exit While
+            End If
+        End While
+        i += 1
+        Return sb.ToString()
+    End Function
+
+    Friend Function ConvertCall(expr As List(Of Tok), typ As String) As List(Of Tok)
         Dim r As New List(Of Tok) From {New Tok(TokKind.Word, "TSQL_CV"), New Tok(TokKind.Sym, "(")}
         r.AddRange(expr)
         r.Add(New Tok(TokKind.Sym, ","))

@@ -46,6 +46,15 @@ Public Class MainTests
         Assert.AreEqual(0, front.Parent.Controls.GetChildIndex(front))
     End Sub
 
+    ' The screen opened from the menu lies inside the main window, in an MDI area that fills it.
+    <Test()> Public Sub OpenedScreenIsSeenInsideTheMainWindow()
+        Dim m = Login()
+        m.SeriesMasterToolStripMenuItem.PerformClick()
+        Dim area = Opened("SER_FORM").Parent
+        Assert.Greater(area.Width, m.ClientSize.Width \ 2)
+        Assert.Greater(area.Height, m.ClientSize.Height \ 2)
+    End Sub
+
     Public Sub CloseMainApart()
         Dim m = Login()
         Console.WriteLine("OPEN " & m.Visible)

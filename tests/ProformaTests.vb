@@ -201,4 +201,23 @@ Public Class ProformaTests
         Assert.AreEqual("BASMATI RICE", r.Rows(0)("IT_DESC"))
         Assert.AreEqual(2.5, CDbl(r.Rows(0)("IT_QTY")))
     End Sub
+
+    ' A typed line is drawn in the grid at the row height and font the form sets: the Description cell holds dark text pixels.
+    <Test()> Public Sub TypedLineIsDrawnInTheGrid()
+        Dim f = Open("PJG")
+        Pick(f, "PJG")
+        Line(f, 0, "PARBOILED RICE", 25, 412.5)
+        Dim g = f.PIGRID
+        Dim cell = g.GetCellDisplayRectangle(1, 0, False)
+        Dim dark = 0
+        Using b As New Bitmap(g.Width, g.Height), paper = Graphics.FromImage(b)
+            Raise(g, "OnPaint", New PaintEventArgs(paper, g.ClientRectangle))
+            For x = cell.Left To cell.Right - 1
+                For y = cell.Top To cell.Bottom - 1
+                    If b.GetPixel(x, y).GetBrightness() < 0.3 Then dark += 1
+                Next
+            Next
+        End Using
+        Assert.Greater(dark, 50)
+    End Sub
 End Class

@@ -668,6 +668,26 @@ Namespace C1.Win.C1TrueDBGrid
             MyBase.OnCellFormatting(e)
         End Sub
 
+        ''' <summary>A cell's text is drawn clipped to the cell, also where the row is lower than its font.</summary>
+        Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
+            MyBase.OnCellPainting(e)
+            If e.Handled OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse e.FormattedValue Is Nothing Then Return
+            e.Paint(e.ClipBounds, e.PaintParts And Not DataGridViewPaintParts.ContentForeground)
+            Dim selected As Boolean = (e.State And DataGridViewElementStates.Selected) <> 0
+            TextRenderer.DrawText(e.Graphics, e.FormattedValue.ToString(), e.CellStyle.Font, e.CellBounds,
+                                  If(selected, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor), TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+            e.Handled = True
+        End Sub
+
+        ''' <summary>
+        ''' Shown (its tab page selected, say), the grid lays its scroll bars out again along its edges: the
+        ''' DataGridView places them only while it is shown, and keeps the place they had when they were turned on.
+        ''' </summary>
+        Protected Overrides Sub OnVisibleChanged(e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            If Visible Then PerformLayout()
+        End Sub
+
         ''' <summary>Text that does not fit the column's type is refused quietly (the cell keeps its value).</summary>
         Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
             e.ThrowException = False

@@ -152,7 +152,7 @@ Public Class COMP_ADD
     End Sub
 
     Private Sub CSHNM_KeyDown(sender As Object, e As KeyEventArgs) Handles CSHNM.KeyDown
-        If e.KeyCode <> Keys.Enter AndAlso Not Char.IsLetter(ChrW(e.KeyData)) Then
+        If e.KeyCode <> Keys.Enter AndAlso (e.KeyCode < Keys.A OrElse e.KeyCode > Keys.Z) AndAlso e.KeyCode <> Keys.ShiftKey AndAlso e.KeyCode <> Keys.Back AndAlso e.KeyCode <> Keys.Delete AndAlso e.KeyCode <> Keys.Left AndAlso e.KeyCode <> Keys.Right AndAlso e.KeyCode <> Keys.Up AndAlso e.KeyCode <> Keys.Down Then
             Beep()
             MsgBox("Wrong Key Press Try again Press on A to Z", vbCritical, "Caution....")
             CSHNM.Text = ""
@@ -191,10 +191,13 @@ Public Class COMP_ADD
                 cmd11.Parameters.AddWithValue("@COMP_PASS", CPAS.Text)
                 cmd11.Parameters.AddWithValue("@COMP_LOG", LFLNM.Text)
                 CNNREP1.Open()
-                cmd11.ExecuteNonQuery()
+                Try
+                    cmd11.ExecuteNonQuery()
 
 
-                CNNREP1.Close()
+                Finally
+                    CNNREP1.Close()
+                End Try
                 Beep()
                 MsgBox("Company Launched Successfully.......", vbInformation, "Caution....")
                 End
@@ -232,10 +235,16 @@ Public Class COMP_ADD
                 cmd01.Parameters.AddWithValue("@OLD_NAME", OLDNM)
 
                 CNNREP1.Open()
-                cmd01.ExecuteNonQuery()
-                cmd11.ExecuteNonQuery()
-
-                CNNREP1.Close()
+                Try
+                    Dim trn As SqlTransaction = CNNREP1.BeginTransaction()
+                    cmd01.Transaction = trn
+                    cmd11.Transaction = trn
+                    cmd01.ExecuteNonQuery()
+                    cmd11.ExecuteNonQuery()
+                    trn.Commit()
+                Finally
+                    CNNREP1.Close()
+                End Try
                 Beep()
                 MsgBox("Company Modification Successfully.......", vbInformation, "Caution....")
                 End

@@ -59,6 +59,8 @@ Public Class LoginTests
         Dim a = EMS.My.MyProject.Forms.COMP_ADD
         a.CONM.Text = Company
         a.CPAS.Text = "XX"
+        ' A capital typed with Shift is a letter like any other.
+        Key(a.CSHNM, Keys.Shift Or Keys.X)
         a.CSHNM.Text = "X"
         a.C1Button1.PerformClick()
         StringAssert.StartsWith("Company Already Exists", Messages.Single())

@@ -46,7 +46,7 @@ Public Class COMP_SELECT
         Dim ds As New DataSet() : comd.Fill(ds, "COMPFILE")
         Dim mRecBind As BindingManagerBase = Me.BindingContext(ds, "COMPFILE")
         If mRecBind.Count >= 1 Then
-            mRecBind.Position = 1 : Dim rowb As DataRow = ds.Tables("COMPFILE").Rows(mRecBind.Position)
+            mRecBind.Position = 0 : Dim rowb As DataRow = ds.Tables("COMPFILE").Rows(mRecBind.Position)
             SOFT_CNM = rowb.Item("COMP_NAME")
             If Not IsDBNull(rowb.Item("COMP_ADD")) Then SOFT_ADD = rowb.Item("COMP_ADD")
             If Not IsDBNull(rowb.Item("COMP_HEAD")) Then SOFT_HEAD = rowb.Item("COMP_HEAD")

@@ -12,8 +12,8 @@ Public Class DOCMAST
                 ' Only file names containing a dot are listed.
                 If File.Name Like "*.*" Then
                     X = File.Name
-                    ' Drops the last four characters, so "INV01.rpt" lists as "INV01".
-                    X = Mid(X, 1, X.ToString.Length - 4)
+                    ' Drops the extension, so "INV01.rpt" lists as "INV01".
+                    X = IO.Path.GetFileNameWithoutExtension(X.ToString)
                     DFLNM.AddItem(X)
                 End If
             Next
@@ -141,8 +141,17 @@ Public Class DOCMAST
         ' Opening a connection that is already open throws, so it is closed first.
         If SQLCNN.State = ConnectionState.Open Then SQLCNN.Close()
         SQLCNN.Open()
-        SQLUPDATECOMD.ExecuteNonQuery()
-        SQLINSERTCMD.ExecuteNonQuery()
+        Dim SQLTRN As SqlClient.SqlTransaction = SQLCNN.BeginTransaction()
+        SQLUPDATECOMD.Transaction = SQLTRN
+        SQLINSERTCMD.Transaction = SQLTRN
+        Try
+            SQLUPDATECOMD.ExecuteNonQuery()
+            SQLINSERTCMD.ExecuteNonQuery()
+            SQLTRN.Commit()
+        Catch
+            SQLTRN.Rollback()
+            Throw
+        End Try
         SQLCNN.Close()
         Beep()
         ' Reloads the list so the saved name shows in the drop-down.

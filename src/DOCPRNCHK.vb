@@ -226,11 +226,11 @@ Public Class DOCPRNCHK
                                 End If
                                 If IsDBNull(.Item("IT_NET_WT")) = False Then
                                     NTWT(K) = Val(.Item("IT_NET_WT"))
-                                    NSUMGWT += Val(.Item("IT_NET_WT"))
+                                    NSUMTWT += Val(.Item("IT_NET_WT"))
                                 End If
                                 If IsDBNull(.Item("IT_GROSS_WT")) = False Then
                                     GTWT(K) = Val(.Item("IT_GROSS_WT"))
-                                    NSUMTWT += Val(.Item("IT_GROSS_WT"))
+                                    NSUMGWT += Val(.Item("IT_GROSS_WT"))
                                 End If
 
                                 If IsDBNull(.Item("IT_TARE_WT")) = False Then
@@ -363,7 +363,7 @@ Public Class DOCPRNCHK
                     ' A24 to A28 and A62 to A88 are not part of this row. Only the fields read
                     ' just above are copied, and the order here is what maps each one to its
                     ' column.
-                    Dim MVALS() As Object = {INVNOn.Text, A1, A2, A3, A4, A5, A6, A7, A8, A9, A10, A11, A12, A13, A14, A15, A16, A17, A18, A19, A20, A21, A22, A23, A29, A30, A31, A32, A33, A34, A35, A36, A37, A38, A39, A40, A41, A42, A43, A44, A45, A46, A47, A48, A49, A50, A51, A52, A53, A54, A55, A56, A57, A58, A59, A60, A61, A89, A90, A91, A92, A93, A94, A95, A96, A97, A98, A99, a100, a101, PTRDESC, BSCERT, TBAGS, SUMNWT, SUMGWT, SUMTWT, NSUMTWT, NSUMGWT, NSUMTRWT, SUMAMT, a102, a103, a104, a105, a106, a107, a108}
+                    Dim MVALS() As Object = {INVNOn.Text, A1, A2, A3, A4, A5, A6, A7, A8, A9, A10, A11, A12, A13, A14, A15, A16, A17, A18, A19, A20, A21, A22, A23, A29, A30, A31, A32, A33, A34, A35, A36, A37, A38, A39, A40, A41, A42, A43, A44, A45, A46, A47, A48, A49, A50, A51, A52, A53, A54, A55, A56, A57, A58, A59, A60, A61, A89, A90, A91, A92, A93, A94, A95, A96, A97, A98, A99, a100, a101, PTRDESC, BSCERT, TBAGS, SUMNWT, SUMGWT, SUMTWT, NSUMGWT, NSUMTWT, NSUMTRWT, SUMAMT, a102, a103, a104, a105, a106, a107, a108}
                     ' The placeholder count is taken from MVALS.Length, so this column list and
                     ' MVALS must grow and shrink together and stay in the same order. The ten
                     ' totals bind by position to [T_DESC] through [TOTAMT], and a108 lands in

@@ -52,7 +52,7 @@ Partial Public Class EXForm
         IGRID.SetDataBinding()
         IGRID.AddRows(100)
         IGRID.RowHeight = 20
-        Dim FONT1 As New Font(IGRID.Font.Size, 10)
+        Dim FONT1 As New Font(IGRID.Font.Name, 10)
         ' Column 12, the blank end-of-row column, keeps the grid's default font.
         For I As Integer = 0 To 11
             IGRID.Splits(0).DisplayColumns(I).Style.Font = FONT1

@@ -11,7 +11,7 @@ Partial Public Class EXForm
 
     ''' <summary>
     ''' Fires when the cursor leaves a cell, so e.LastCol is the column just edited. The order of
-    ''' steps matters: the amount is worked out from column 7 before column 7 is recalculated from
+    ''' steps matters: the amount is worked out from column 7 after column 7 is recalculated from
     ''' column 3 below.
     ''' </summary>
     Private Sub IGRID_RowColChange(ByVal sender As Object, ByVal e As C1.Win.C1TrueDBGrid.RowColChangeEventArgs) Handles IGRID.RowColChange
@@ -21,14 +21,6 @@ Partial Public Class EXForm
         Dim DSQTY As Object = 0
 
         BKVAL = IGRID.Bookmark
-        ' If either factor is null, AMT stays 0 and column 11 is still written, so it becomes 0
-        ' rather than keeping an old amount.
-        If e.LastCol = 7 Or e.LastCol = 10 Then
-            If Not IsDBNull(IGRID.Item(BKVAL, 7)) And Not IsDBNull(IGRID.Item(BKVAL, 10)) Then
-                AMT = IGRID.Item(BKVAL, 7) * IGRID.Item(BKVAL, 10)
-            End If
-            IGRID.Item(BKVAL, 11) = AMT
-        End If
 
         ' Column 6 holds column 5 minus column 4, or 0 if either is null. For example, 52 and 40
         ' give 12.
@@ -61,6 +53,15 @@ Partial Public Class EXForm
 
         If Not IsDBNull(IGRID.Item(BKVAL, 3)) And Not IsDBNull(IGRID.Item(BKVAL, 6)) Then
             IGRID.Item(BKVAL, 9) = ((IGRID.Item(BKVAL, 3) * IGRID.Item(BKVAL, 6)) / 1000)
+        End If
+
+        ' If either factor is null, AMT stays 0 and column 11 is still written, so it becomes 0
+        ' rather than keeping an old amount.
+        If e.LastCol = 3 Or e.LastCol = 4 Or e.LastCol = 7 Or e.LastCol = 10 Then
+            If Not IsDBNull(IGRID.Item(BKVAL, 7)) And Not IsDBNull(IGRID.Item(BKVAL, 10)) Then
+                AMT = IGRID.Item(BKVAL, 7) * IGRID.Item(BKVAL, 10)
+            End If
+            IGRID.Item(BKVAL, 11) = AMT
         End If
 
         ' GRDTOT runs on every move, even when none of the columns above changed.

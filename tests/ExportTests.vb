@@ -133,6 +133,15 @@ Public Class ExportTests
         Assert.AreEqual({97D, 8603D}, {f.EX_INSAMT.Value, f.EX_TINVAMT.Value})
     End Sub
 
+    ' Changing the bags after the rate works out the net weight, then the amount, again.
+    <Test()> Public Sub ChangedBagsWorkOutTheAmountAgain()
+        Dim f = Open()
+        Cells(f.IGRID, 0, 3, 100, 50)
+        Cells(f.IGRID, 0, 10, 2000)
+        Cells(f.IGRID, 0, 3, 200)
+        Assert.AreEqual({10.0, 20000.0}, {CDbl(f.IGRID(0, 7)), CDbl(f.IGRID(0, 11))})
+    End Sub
+
     <Test()> Public Sub UpdateNeedsASeries()
         Dim f = Open()
         Dim before = Query("SELECT * FROM EXPORT_MAIN").Rows.Count

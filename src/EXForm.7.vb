@@ -28,7 +28,7 @@ Partial Public Class EXForm
         BMC = Me.BindingContext(DS, "MFILE")
         I = BMC.Count
         If I >= 1 Then
-            BMC.Position = 1
+            BMC.Position = 0
             With DS.Tables("MFILE").Rows(BMC.Position)
                 ' A null MADDRESS leaves ADQ as the empty string set above.
                 If Not IsDBNull(.Item("MADDRESS")) Then
@@ -119,12 +119,18 @@ Partial Public Class EXForm
                 CMD.Parameters.AddWithValue("@SCN", EXSCN.Value)
             Next
 
-            CMND.ExecuteNonQuery()
-            CMND1.ExecuteNonQuery()
-            CMND2.ExecuteNonQuery()
-            CMND3.ExecuteNonQuery()
-            SMST.Commit()
-            SQLCNN.Close()
+            Try
+                CMND.ExecuteNonQuery()
+                CMND1.ExecuteNonQuery()
+                CMND2.ExecuteNonQuery()
+                CMND3.ExecuteNonQuery()
+                SMST.Commit()
+            Catch
+                SMST.Rollback()
+                Throw
+            Finally
+                SQLCNN.Close()
+            End Try
 
             ' After deleting, the screen is refreshed and returned to the first tab for the next
             ' entry.

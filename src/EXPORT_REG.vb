@@ -382,16 +382,18 @@ Public Class EXPORT_REG
     ''' </summary>
     Private Sub OGRID_FormatText(ByVal sender As Object, ByVal e As C1.Win.C1TrueDBGrid.FormatTextEventArgs) Handles OGRID.FormatText
         If e.ColIndex = 2 Or e.ColIndex = 6 Or e.ColIndex = 15 Then
-            ' Blank or all-space values are left as they are, so CDate never sees them. A
-            ' non-blank value that is not a date makes CDate throw.
-            If Len(Trim(e.Value)) <> 0 Then
+            ' Blank or all-space values, and values that are not dates, are left as they are, so
+            ' CDate never sees them.
+            If Len(Trim(e.Value)) <> 0 AndAlso IsDate(e.Value) Then
                 e.Value = Format(CDate(e.Value), "dd/MM/yyyy")
             End If
         End If
         If e.ColIndex >= 11 And e.ColIndex <= 14 Then
-            ' Val turns text that is not a number into 0, so such a cell shows "0.00". For
-            ' example, 1234.5 shows as "1234.50" and 0.456 as "0.46".
-            e.Value = Format(Val(e.Value), "##########0.00")
+            ' Text that is not a number is left as it is. For example, 1234.5 shows as "1234.50"
+            ' and 0.456 as "0.46".
+            If IsNumeric(e.Value) Then
+                e.Value = Format(Val(e.Value), "##########0.00")
+            End If
         End If
     End Sub
 
@@ -592,9 +594,10 @@ Public Class EXPORT_REG
         End If
 
         If rptp = 2 Then
-            ' The extension is added to whatever name the dialog returns, so "report" becomes
+            ' The extension is added when the name the dialog returns lacks it, so "report" becomes
             ' "report.xlsx".
-            Dim exfile = SaveFileDialog1.FileName + exxtn
+            Dim exfile = SaveFileDialog1.FileName
+            If Not exfile.EndsWith(CStr(exxtn), StringComparison.OrdinalIgnoreCase) Then exfile = exfile + exxtn
             OGRID.SaveExcel(exfile)
 
         End If

@@ -59,7 +59,7 @@ Public Class NEWLoginForm
         CVT = ""
         OPSSS = ""
 
-        For II = 1 To Len(PSSS)
+        For II = 1 To Len(PSSWD)
 
             OCVT = Chr(Asc(Mid(PSSWD, II, 1)) - (100 + II))
             CVT = CVT + LTrim(OCVT)

@@ -50,7 +50,7 @@ Public Class PI_Form
         ' depend on it.
         PIGRID.AddRows(100)
         PIGRID.RowHeight = 20
-        Dim ATASFONT As New Font(PIGRID.Font.Size, 10)
+        Dim ATASFONT As New Font(PIGRID.Font.FontFamily, 10)
         Dim zz As Integer
         For zz = 0 To 6
             PIGRID.Splits(0).DisplayColumns(zz).Style.Font = ATASFONT
@@ -381,9 +381,9 @@ Public Class PI_Form
     Private Sub PIGRID_RowColChange(ByVal sender As Object, ByVal e As C1.Win.C1TrueDBGrid.RowColChangeEventArgs) Handles PIGRID.RowColChange
         Dim aagam, cell As Object
         aagam = 0
-        cell = PIGRID.Bookmark
+        cell = e.LastRow
         ' On leaving the Qty, Rate or Amount column, Amount is recomputed as Qty times Rate for
-        ' the row at Bookmark. Qty 2.5 at rate 400 gives 1000. If either value is null, Amount
+        ' the row just left. Qty 2.5 at rate 400 gives 1000. If either value is null, Amount
         ' becomes 0, so a value typed by hand into Amount is overwritten.
         If (e.LastCol = 3) Or (e.LastCol = 4) Or (e.LastCol = 5) Then
             If Not (IsDBNull(PIGRID.Item(cell, 3))) And Not (IsDBNull(PIGRID.Item(cell, 4))) Then
@@ -503,28 +503,40 @@ Public Class PI_Form
                 SQLCNN.Open()
                 ' Saving replaces the invoice: the header and all its lines are deleted, then
                 ' written again under the same company, series and number. The same steps create a
-                ' new invoice when nothing exists to delete. No transaction joins these commands.
-                cmd1.ExecuteNonQuery()
-                cmd2.ExecuteNonQuery()
-                cmd3.ExecuteNonQuery()
-                If xco > 0 Then
-                    For i = 1 To xco
-                        COMM4 = "INSERT INTO PI_TRAN ([PI_COMP_CODE],[PI_SER],[PI_NO],[PI_SRL],[PI_DESC],[PI_BRAND],[PI_QTY],[PI_RATE],[PI_AMT]) " & _
-                        "VALUES " & _
-                        "(@COMP,@SER,@NO,@SRL,@DESC,@BRAND,@QTY,@RATE,@AMT)"
-                        Dim cmd4 As New SqlClient.SqlCommand(COMM4, Module1.SQLCNN)
-                        cmd4.Parameters.AddWithValue("@COMP", Convert.ToString(SOFT_CODE))
-                        cmd4.Parameters.AddWithValue("@SER", PI_CODE.Text)
-                        cmd4.Parameters.AddWithValue("@NO", PISNO.Value)
-                        cmd4.Parameters.AddWithValue("@SRL", i)
-                        cmd4.Parameters.AddWithValue("@DESC", lcty(i))
-                        cmd4.Parameters.AddWithValue("@BRAND", ldes(i))
-                        cmd4.Parameters.AddWithValue("@QTY", lqty(i))
-                        cmd4.Parameters.AddWithValue("@RATE", lrate(i))
-                        cmd4.Parameters.AddWithValue("@AMT", lamt(i))
-                        cmd4.ExecuteNonQuery()
-                    Next
-                End If
+                ' new invoice when nothing exists to delete. One transaction joins these commands.
+                Dim trn As SqlTransaction = SQLCNN.BeginTransaction()
+                cmd1.Transaction = trn
+                cmd2.Transaction = trn
+                cmd3.Transaction = trn
+                Try
+                    cmd1.ExecuteNonQuery()
+                    cmd2.ExecuteNonQuery()
+                    cmd3.ExecuteNonQuery()
+                    If xco > 0 Then
+                        For i = 1 To xco
+                            COMM4 = "INSERT INTO PI_TRAN ([PI_COMP_CODE],[PI_SER],[PI_NO],[PI_SRL],[PI_DESC],[PI_BRAND],[PI_QTY],[PI_RATE],[PI_AMT]) " & _
+                            "VALUES " & _
+                            "(@COMP,@SER,@NO,@SRL,@DESC,@BRAND,@QTY,@RATE,@AMT)"
+                            Dim cmd4 As New SqlClient.SqlCommand(COMM4, Module1.SQLCNN)
+                            cmd4.Parameters.AddWithValue("@COMP", Convert.ToString(SOFT_CODE))
+                            cmd4.Parameters.AddWithValue("@SER", PI_CODE.Text)
+                            cmd4.Parameters.AddWithValue("@NO", PISNO.Value)
+                            cmd4.Parameters.AddWithValue("@SRL", i)
+                            cmd4.Parameters.AddWithValue("@DESC", lcty(i))
+                            cmd4.Parameters.AddWithValue("@BRAND", ldes(i))
+                            cmd4.Parameters.AddWithValue("@QTY", lqty(i))
+                            cmd4.Parameters.AddWithValue("@RATE", lrate(i))
+                            cmd4.Parameters.AddWithValue("@AMT", lamt(i))
+                            cmd4.Transaction = trn
+                            cmd4.ExecuteNonQuery()
+                        Next
+                    End If
+                    trn.Commit()
+                Catch
+                    trn.Rollback()
+                    SQLCNN.Close()
+                    Throw
+                End Try
                 SQLCNN.Close()
                 ' New exporter, consignee and port names are added to MFILE before RFSH, so the
                 ' reloaded pick lists include them.
@@ -824,8 +836,7 @@ Public Class PI_Form
         Dim xx As String
         Dim cmd1 As OleDbCommand
         Dim ik As Object
-        ' With no item lines found, EMS_PI is neither cleared nor refilled, so it keeps whatever
-        ' the previous print left.
+        ' With no item lines found, EMS_PI is only cleared and not refilled.
         If xco <> 0 Then
             ' EMS_PI is used as a scratch table. All of its rows are removed, then one row is
             ' written for each item line, and every row repeats the header and company fields.
@@ -870,6 +881,12 @@ Public Class PI_Form
                 cmd2.Parameters.AddWithValue("@CLOGO", Convert.ToString(COLOGO))
                 Dim ctr = cmd2.ExecuteNonQuery()
             Next
+            CNNREPX.Close()
+        Else
+            If CNNREPX.State = ConnectionState.Open Then CNNREPX.Close()
+            CNNREPX.Open()
+            cmd1 = New OleDbCommand("DELETE FROM EMS_PI", CNNREPX)
+            cmd1.ExecuteNonQuery()
             CNNREPX.Close()
         End If
     End Sub

@@ -83,6 +83,12 @@ Public Class ProformaTests
         Assert.AreEqual(1, Query("SELECT * FROM MFILE WHERE MNAME='JPI SAVE MILLS BUYER' AND TYPE='C'").Rows.Count)
         Assert.AreEqual(1, Query("SELECT * FROM MFILE WHERE MNAME='PJS PORT' AND TYPE='POD'").Rows.Count)
         Assert.AreEqual("", f.EXNAM.Text)
+        ' Leaving the Rate cell for another row works out the Amount of the row left.
+        Dim g = f.PIGRID
+        g.Row = 4 : g.Col = 3 : g.Columns(3).Value = 3
+        g.Col = 4 : g.Columns(4).Value = 7
+        g.Row = 5
+        Assert.AreEqual(21, CDbl(g.Item(4, 5)))
     End Sub
 
     ' Load: the series then proposes MAX(PI_NO)+1; leaving PISNO at 1 shows invoice 1 with its lines.
@@ -200,6 +206,10 @@ Public Class ProformaTests
         Assert.AreEqual("PJU/1", r.Rows(0)("PI_MAINBIL"))
         Assert.AreEqual("BASMATI RICE", r.Rows(0)("IT_DESC"))
         Assert.AreEqual(2.5, CDbl(r.Rows(0)("IT_QTY")))
+        ' A number with no stored lines prints none of the last invoice's lines.
+        Pick(f, "PJU", "2")
+        Click(f.C1Button3)
+        Assert.AreEqual(0, Local("SELECT * FROM EMS_PI").Rows.Count)
     End Sub
 
     ' A typed line is drawn in the grid at the row height and font the form sets: the Description cell holds dark text pixels.

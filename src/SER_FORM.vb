@@ -78,11 +78,12 @@ Public Class SER_FORM
         Dim SERCOMD As SqlClient.SqlCommand
         QUERY5 = "INSERT INTO SERMAST ([CODE],[NAME],[TYPE],[SER_COMPCODE]) VALUES (@CODE,@NAME,@TYPE,@COMPCODE)"
 
-        ' Saving deletes every row with this CODE, whatever its SER_COMPCODE, and then inserts the
+        ' Saving deletes the row with this CODE for the current SER_COMPCODE, and then inserts the
         ' new row, so an existing code is replaced.
-        DELCMD = "delete from SERMAST WHERE CODE=@CODE"
+        DELCMD = "delete from SERMAST WHERE CODE=@CODE AND SER_COMPCODE=@COMPCODE"
         SQLCMD = New SqlClient.SqlCommand(DELCMD, SQLCNN)
         SQLCMD.Parameters.AddWithValue("@CODE", S_CODE.Text)
+        SQLCMD.Parameters.AddWithValue("@COMPCODE", Convert.ToString(SOFT_CODE))
         SERCOMD = New SqlClient.SqlCommand(QUERY5, SQLCNN)
         SERCOMD.Parameters.AddWithValue("@CODE", S_CODE.Text)
         SERCOMD.Parameters.AddWithValue("@NAME", S_NAME.Text)
@@ -91,12 +92,23 @@ Public Class SER_FORM
         SERCOMD.Parameters.AddWithValue("@TYPE", S_POST.Text)
         SERCOMD.Parameters.AddWithValue("@COMPCODE", Convert.ToString(SOFT_CODE))
         SQLCNN.Open()
+        Dim SERTRAN As SqlClient.SqlTransaction = Nothing
+        Try
+            SERTRAN = SQLCNN.BeginTransaction()
+            SQLCMD.Transaction = SERTRAN
+            SERCOMD.Transaction = SERTRAN
 
-        SQLCMD.ExecuteNonQuery()
+            SQLCMD.ExecuteNonQuery()
 
-        SERCOMD.ExecuteNonQuery()
+            SERCOMD.ExecuteNonQuery()
 
-        SQLCNN.Close()
+            SERTRAN.Commit()
+        Catch
+            If SERTRAN IsNot Nothing Then SERTRAN.Rollback()
+            Throw
+        Finally
+            SQLCNN.Close()
+        End Try
 
         Beep()
         ' Reloads the list so the saved or removed code shows at once.
@@ -122,8 +134,10 @@ Public Class SER_FORM
         SLIPDS = New DataSet
         ADP.Fill(SLIPDS, "SERMAST")
         CMBIND = Me.BindingContext(SLIPDS, "SERMAST")
-        ' An unknown code leaves S_NAME and S_POST showing the previous series' values.
+        ' An unknown code clears S_NAME and resets S_POST to its default.
         If CMBIND.Count < 1 Then
+            S_NAME.Text = ""
+            S_POST.Text = "INVOICE"
             Exit Sub
         End If
         ' CurrencyManager clamps Position to the last row, so with a single matching row this

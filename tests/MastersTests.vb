@@ -105,12 +105,15 @@ Public Class MastersTests
         Assert.AreEqual(0, Query("SELECT * FROM UFILE WHERE UNAME='MASTERS TYPO'").Rows.Count)
     End Sub
 
-    <Test()> Public Sub SeriesDeleteKeepsOtherCompaniesSeries()
+    <Test()> Public Sub SeriesSaveAndDeleteKeepOtherCompaniesSeries()
         Query("INSERT INTO SERMAST (CODE,NAME,TYPE,SER_COMPCODE) VALUES ('MS2','OTHER SERIES','INVOICE','Z')")
         Login().SeriesMasterToolStripMenuItem.PerformClick()
         Dim f = EMS.My.MyProject.Forms.SER_FORM
         Assert.IsFalse(f.S_CODE.Items.Contains("MS2"))
         f.S_CODE.Text = "MS2"
+        f.S_NAME.Text = "OWN SERIES"
+        f.C1Button17.PerformClick()
+        Assert.AreEqual(1, Query("SELECT * FROM SERMAST WHERE CODE='MS2' AND SER_COMPCODE='Z'").Rows.Count)
         f.C1Button16.PerformClick()
         Assert.AreEqual(1, Query("SELECT * FROM SERMAST WHERE CODE='MS2' AND SER_COMPCODE='Z'").Rows.Count)
     End Sub

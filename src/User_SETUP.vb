@@ -67,14 +67,14 @@ Public Class USER_SETUP
     End Sub
     Private Sub pCNVT()
         Dim lpass1 = Trim$(psss)
-        Dim lengy1 = Len(psss)
+        Dim lengy1 = Len(lpass1)
         Dim TempC
         Dim TempS = ""
         For I = 1 To lengy1
             TempC = CStr(Chr(Asc(Mid(lpass1, I, 1)) - (100 + I)))
-            TempS = TempS + LTrim(TempC)
+            TempS = TempS + TempC
         Next I
-        U_PASS.Text = TempS
+        U_PASS.Text = ""
     End Sub
 #End Region
     Private Sub C1Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C1Button1.Click
@@ -96,9 +96,19 @@ Public Class USER_SETUP
                 SQLcmd2.Parameters.AddWithValue("@UROLE", urol.Text)
                 SQLcmd2.Parameters.AddWithValue("@UPASS", NEW_PASS)
                 SQLCNN.Open()
-                SQLcmd1.ExecuteNonQuery()
-                SQLcmd2.ExecuteNonQuery()
-                SQLCNN.Close()
+                Dim SQLtrn As SqlTransaction = SQLCNN.BeginTransaction()
+                Try
+                    SQLcmd1.Transaction = SQLtrn
+                    SQLcmd2.Transaction = SQLtrn
+                    SQLcmd1.ExecuteNonQuery()
+                    SQLcmd2.ExecuteNonQuery()
+                    SQLtrn.Commit()
+                Catch
+                    SQLtrn.Rollback()
+                    Throw
+                Finally
+                    SQLCNN.Close()
+                End Try
                 Beep()
                 MsgBox("User Updated...Done.....", MsgBoxStyle.Information, "Caution...")
                 UPICK()

@@ -84,10 +84,9 @@ Public Class MastersTests
         Assert.AreEqual("Operator", rows.Rows(0)("UROLE"))
         Assert.AreEqual(EMS.Module1.upassxx, rows.Rows(0)("UPASS"))
         Assert.IsTrue(f.UNM.Items.Contains("MASTERS CLERK"))
-        f.U_PASS.Text = ""
         Type(f.UNM, "ADMIN")
         Assert.AreEqual("Supervisor", f.urol.Text)
-        Assert.AreEqual("ADMIN", f.U_PASS.Text)
+        Assert.AreEqual("", f.U_PASS.Text)
         f.UNM.Text = "MASTERS CLERK"
         f.C1Button2.PerformClick()
         Assert.AreEqual(0, Query("SELECT * FROM UFILE WHERE UNAME='MASTERS CLERK'").Rows.Count)

@@ -108,55 +108,58 @@ Module FIELD_SET
         ' Stays open through the loop, because ExecuteNonQuery needs an open connection and the
         ' adapters leave an open connection open.
         SQLCNN.Open()
-        Dim CM11 As New BindingContext
-        Dim SQLDACMD2 As New OleDb.OleDbDataAdapter(FSTR, CNNREPX)
-        Dim SQLDS2 As New DataSet
-        SQLDACMD2.Fill(SQLDS2, "QUERYDATA")
-        Dim SQLDS3 As BindingManagerBase
-        SQLDS3 = CM11(SQLDS2, "QUERYDATA")
-        Dim RXX As DataRow
-        If SQLDS3.Count >= 1 Then
-            For POS As Integer = 0 To SQLDS3.Count - 1
-                SQLDS3.Position = POS
-                RXX = SQLDS2.Tables("QUERYDATA").Rows(SQLDS3.Position)
-                TBNM = UCase(RXX.Item("TBL_NAME"))
-                FDNM = UCase(RXX.Item("COL_NAME"))
-                FDTY = RXX.Item("D_TYPE")
-                ' INFORMATION_SCHEMA reports max-length types with length -1, so PICKNEWFLD stores
-                ' nvarchar(max) as "nvarchar(-1)". Only the nvarchar form is turned back here.
-                If FDTY = "nvarchar(-1)" Then
-                    FDTY = "nvarchar(max)"
+        Try
+            Dim CM11 As New BindingContext
+            Dim SQLDACMD2 As New OleDb.OleDbDataAdapter(FSTR, CNNREPX)
+            Dim SQLDS2 As New DataSet
+            SQLDACMD2.Fill(SQLDS2, "QUERYDATA")
+            Dim SQLDS3 As BindingManagerBase
+            SQLDS3 = CM11(SQLDS2, "QUERYDATA")
+            Dim RXX As DataRow
+            If SQLDS3.Count >= 1 Then
+                For POS As Integer = 0 To SQLDS3.Count - 1
+                    SQLDS3.Position = POS
+                    RXX = SQLDS2.Tables("QUERYDATA").Rows(SQLDS3.Position)
+                    TBNM = UCase(RXX.Item("TBL_NAME"))
+                    FDNM = UCase(RXX.Item("COL_NAME"))
+                    FDTY = RXX.Item("D_TYPE")
+                    ' INFORMATION_SCHEMA reports max-length types with length -1, so PICKNEWFLD stores
+                    ' nvarchar(max) as "nvarchar(-1)". Every "(-1)" form is turned back here.
+                    If Right(FDTY, 4) = "(-1)" Then
+                        FDTY = Replace(FDTY, "(-1)", "(max)")
 
-                End If
-                ' TBNM is already upper-cased, so only the server side needs UPPER.
-                FATSTR = "select * from INFORMATION_SCHEMA.COLUMNS WHERE UPPER(TABLE_NAME)=@TBNM"
-                Dim CM12 As New BindingContext
-                Dim SQLDACMD3 As New SqlClient.SqlDataAdapter(FATSTR, SQLCNN)
-                SQLDACMD3.SelectCommand.Parameters.AddWithValue("@TBNM", TBNM)
-                Dim SQLDS3A As New DataSet
-                SQLDACMD3.Fill(SQLDS3A, "QUERYDATA")
-                If CM12(SQLDS3A, "QUERYDATA").Count = 0 Then
-
-                Else
-                    FXSTR = "select * from INFORMATION_SCHEMA.COLUMNS WHERE UPPER(TABLE_NAME)=@TBNM AND UPPER(COLUMN_NAME)=@FDNM"
-                    Dim CM13 As New BindingContext
-                    Dim SQLDACMD4 As New SqlClient.SqlDataAdapter(FXSTR, SQLCNN)
-                    SQLDACMD4.SelectCommand.Parameters.AddWithValue("@TBNM", TBNM)
-                    SQLDACMD4.SelectCommand.Parameters.AddWithValue("@FDNM", FDNM)
-                    Dim SQLDS4 As New DataSet
-                    SQLDACMD4.Fill(SQLDS4, "QUERYDATA")
-                    If CM13(SQLDS4, "QUERYDATA").Count = 0 Then
-                        FSTR = "ALTER TABLE " & TBNM & " ADD " & FDNM & " " & FDTY
-                        Dim SQLR1 As New SqlClient.SqlCommand(FSTR, SQLCNN)
-                        SQLR1.ExecuteNonQuery()
                     End If
-                End If
-                RXX = Nothing
-            Next
-        End If
+                    ' TBNM is already upper-cased, so only the server side needs UPPER.
+                    FATSTR = "select * from INFORMATION_SCHEMA.COLUMNS WHERE UPPER(TABLE_NAME)=@TBNM"
+                    Dim CM12 As New BindingContext
+                    Dim SQLDACMD3 As New SqlClient.SqlDataAdapter(FATSTR, SQLCNN)
+                    SQLDACMD3.SelectCommand.Parameters.AddWithValue("@TBNM", TBNM)
+                    Dim SQLDS3A As New DataSet
+                    SQLDACMD3.Fill(SQLDS3A, "QUERYDATA")
+                    If CM12(SQLDS3A, "QUERYDATA").Count = 0 Then
+
+                    Else
+                        FXSTR = "select * from INFORMATION_SCHEMA.COLUMNS WHERE UPPER(TABLE_NAME)=@TBNM AND UPPER(COLUMN_NAME)=@FDNM"
+                        Dim CM13 As New BindingContext
+                        Dim SQLDACMD4 As New SqlClient.SqlDataAdapter(FXSTR, SQLCNN)
+                        SQLDACMD4.SelectCommand.Parameters.AddWithValue("@TBNM", TBNM)
+                        SQLDACMD4.SelectCommand.Parameters.AddWithValue("@FDNM", FDNM)
+                        Dim SQLDS4 As New DataSet
+                        SQLDACMD4.Fill(SQLDS4, "QUERYDATA")
+                        If CM13(SQLDS4, "QUERYDATA").Count = 0 Then
+                            FSTR = "ALTER TABLE " & TBNM & " ADD " & FDNM & " " & FDTY
+                            Dim SQLR1 As New SqlClient.SqlCommand(FSTR, SQLCNN)
+                            SQLR1.ExecuteNonQuery()
+                        End If
+                    End If
+                    RXX = Nothing
+                Next
+            End If
 
 
-        SQLCNN.Close()
+        Finally
+            SQLCNN.Close()
+        End Try
 
     End Sub
 
@@ -177,7 +180,7 @@ Module FIELD_SET
         Dim AA, FDNM, FDTY, FDTM, FDMX
         Dim RSTR As String
         CNT = 0
-        RSTR = "select TABLE_NAME,COLUMN_NAME,DATA_TYPE,CHARACTER_MAXIMUM_LENGTH from INFORMATION_SCHEMA.COLUMNS"
+        RSTR = "select TABLE_NAME,COLUMN_NAME,DATA_TYPE,CHARACTER_MAXIMUM_LENGTH,NUMERIC_PRECISION,NUMERIC_SCALE from INFORMATION_SCHEMA.COLUMNS"
         Dim CMDS1 As New BindingContext
         Dim SDRS1 As New SqlClient.SqlDataAdapter(RSTR, SQLCNN)
         Dim DSRS1 As New DataSet
@@ -197,7 +200,9 @@ Module FIELD_SET
                 AA = FDTY
                 ' Str(50) gives " 50", hence the LTrim. An nvarchar of length 50 becomes
                 ' "nvarchar(50)", while int has a NULL length and stays "int".
-                If Not (IsDBNull(FDMX)) Then
+                If FDTY = "decimal" Or FDTY = "numeric" Then
+                    AA = AA + "(" + LTrim(Str(DRR.Item("NUMERIC_PRECISION"))) + "," + LTrim(Str(DRR.Item("NUMERIC_SCALE"))) + ")"
+                ElseIf Not (IsDBNull(FDMX)) And FDTY <> "text" And FDTY <> "ntext" Then
                     AA = AA + "(" + LTrim(Str(FDMX)) + ")"
                 End If
 

@@ -128,8 +128,18 @@ Public Class mastForm
         ' SqlConnection.Open throws if the connection is already open, so it is closed first.
         If SQLCNN.State = ConnectionState.Open Then SQLCNN.Close()
         SQLCNN.Open()
-        CMD.ExecuteNonQuery()
-        CMD1.ExecuteNonQuery()
+        Dim TRN As SqlTransaction = SQLCNN.BeginTransaction()
+        CMD.Transaction = TRN
+        CMD1.Transaction = TRN
+        Try
+            CMD.ExecuteNonQuery()
+            CMD1.ExecuteNonQuery()
+            TRN.Commit()
+        Catch
+            TRN.Rollback()
+            SQLCNN.Close()
+            Throw
+        End Try
         SQLCNN.Close()
         Beep()
         ' Reloads the list so the saved entry shows in PNM.

@@ -43,7 +43,7 @@ Public Class COMP_ADD
         COMPDA.Fill(COMPRS, "COMPFILE")
         COMPBS = Me.BindingContext(COMPRS, "COMPFILE")
         If COMPBS.Count >= 1 Then
-            COMPBS.Position = 1
+            COMPBS.Position = 0
             COMPDR = COMPRS.Tables("COMPFILE").Rows(COMPBS.Position)
             SOFCODE = Trim(COMPDR("COMP_CODE"))
         End If
@@ -95,7 +95,7 @@ Public Class COMP_ADD
             TDBASE.Fill(TDDSET, "QUERYDATA")
             TDBS = Me.BindingContext(TDDSET, "QUERYDATA")
             If TDBS.Count >= 1 Then
-                TDBS.Position = 1
+                TDBS.Position = 0
                 TDDR = TDDSET.Tables("QUERYDATA").Rows(TDBS.Position)
                 If IsDBNull(TDDR("COMP_ADD")) = False Then
                     CADD.Text = TDDR("COMP_ADD")

@@ -351,9 +351,9 @@ Public Class PI_Form
         adp.Fill(DS100, "MFILE")
         CUR = Me.BindingContext(DS100, "MFILE")
         If CUR.Count >= 1 Then
-            ' Position is clamped to Count - 1, so this reads the first matching row. When several
-            ' MFILE rows share the name and type, only that first row's address is used.
-            CUR.Position = 1
+            ' This reads the first matching row. When several MFILE rows share the name and type,
+            ' only that first row's address is used.
+            CUR.Position = 0
             Dim loro As DataRow
             loro = DS100.Tables("MFILE").Rows(CUR.Position)
             ' If no match is found or the address is null, the address box keeps what the user

@@ -84,7 +84,7 @@ Public Class mastForm
         DADD.Fill(DS, "QUERYDATA")
         CMNG = BindingContext(DS, "QUERYDATA")
         If CMNG.Count < 1 Then Exit Sub
-        CMNG.Position() = 1
+        CMNG.Position() = 0
         ROW = DS.Tables("QUERYDATA").Rows(CMNG.Position())
         If IsDBNull(ROW("MADDRESS")) = False Then PNADD.Text = ROW.Item("MADDRESS")
         ROW = Nothing

@@ -61,7 +61,7 @@ Public Class oldtonew
         CMDDT.Fill(CMDDS, "COMPFILE")
         Dim cnt As BindingManagerBase = Me.BindingContext(CMDDS, "COMPFILE")
         If cnt.Count >= 1 Then
-            cnt.Position = 1 : Dim vr As DataRow = CMDDS.Tables("COMPFILE").Rows(cnt.Position)
+            cnt.Position = 0 : Dim vr As DataRow = CMDDS.Tables("COMPFILE").Rows(cnt.Position)
             comp_name = vr("COMP_NAME")
             If Not IsDBNull(vr("COMP_ADD")) Then comp_add = vr("COMP_ADD")
             If Not IsDBNull(vr("COMP_HEAD")) Then comp_head = vr("COMP_HEAD")

@@ -20,7 +20,9 @@ Partial Public Class EXForm
         AMT = 0
         Dim DSQTY As Object = 0
 
+        ' The row just left gets the results; on the first move there is none, so the current row.
         BKVAL = IGRID.Bookmark
+        If e.LastRow >= 0 Then BKVAL = e.LastRow
 
         ' Column 6 holds column 5 minus column 4, or 0 if either is null. For example, 52 and 40
         ' give 12.

@@ -76,9 +76,23 @@ Partial Public Class NGOFORM
         Next
         Dim DST2 As New DataSet
         DST2.BeginInit()
-        ' The delete runs first. If the insert then throws, the old row is already gone.
-        SADP1.Fill(DST1)
-        SADP2.Fill(DST2)
+        ' The delete runs first, in one transaction with the insert, so a failing insert keeps the
+        ' old row.
+        If SQLCNN.State = ConnectionState.Open Then SQLCNN.Close()
+        SQLCNN.Open()
+        Dim NGOTRN As SqlTransaction = SQLCNN.BeginTransaction()
+        SADP1.SelectCommand.Transaction = NGOTRN
+        SADP2.SelectCommand.Transaction = NGOTRN
+        Try
+            SADP1.Fill(DST1)
+            SADP2.Fill(DST2)
+            NGOTRN.Commit()
+        Catch
+            NGOTRN.Rollback()
+            Throw
+        Finally
+            SQLCNN.Close()
+        End Try
         DST2.EndInit()
         BLNK()
         Beep()

@@ -1,6 +1,70 @@
 Partial Class NGOFORM
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents TRT As System.Windows.Forms.ComboBox
+    Friend WithEvents C1Label42 As C1.Win.C1Input.C1Label
+    Friend WithEvents S_TOT As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label41 As C1.Win.C1Input.C1Label
+    Friend WithEvents S_INS As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1DockingTabPage6 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents C1Label40 As C1.Win.C1Input.C1Label
+    Friend WithEvents S_FRT As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label39 As C1.Win.C1Input.C1Label
+    Friend WithEvents s_fobv As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label38 As C1.Win.C1Input.C1Label
+    Friend WithEvents S_COM As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label34 As C1.Win.C1Input.C1Label
+    Friend WithEvents LED As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents C1Label35 As C1.Win.C1Input.C1Label
+    Friend WithEvents EXR As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label36 As C1.Win.C1Input.C1Label
+    Friend WithEvents SBD As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents C1Label37 As C1.Win.C1Input.C1Label
+    Friend WithEvents SBN As C1.Win.C1Input.C1TextBox
+    Friend WithEvents C1DockingTab6 As C1.Win.C1Command.C1DockingTab
+    Friend WithEvents C1Label33 As C1.Win.C1Input.C1Label
+    Friend WithEvents IRATE As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents CSTY As System.Windows.Forms.ComboBox
+    Friend WithEvents C1Label32 As C1.Win.C1Input.C1Label
+    Friend WithEvents C1Label27 As C1.Win.C1Input.C1Label
+    Friend WithEvents cinsp As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label25 As C1.Win.C1Input.C1Label
+    Friend WithEvents C1Label24 As C1.Win.C1Input.C1Label
+    Friend WithEvents C1Label17 As C1.Win.C1Input.C1Label
+    Friend WithEvents C1Label28 As C1.Win.C1Input.C1Label
+    Friend WithEvents IAMT As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label29 As C1.Win.C1Input.C1Label
+    Friend WithEvents IAIV As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label30 As C1.Win.C1Input.C1Label
+    Friend WithEvents CSD As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents NOD As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label15 As C1.Win.C1Input.C1Label
+    Friend WithEvents ROI As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label31 As C1.Win.C1Input.C1Label
+    Friend WithEvents ICN As C1.Win.C1Input.C1TextBox
+    Friend WithEvents C1DockingTabPage5 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents C1Label20 As C1.Win.C1Input.C1Label
+    Friend WithEvents DUD As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents C1Label11 As C1.Win.C1Input.C1Label
+    Friend WithEvents C1DockingTab5 As C1.Win.C1Command.C1DockingTab
+    Friend WithEvents C1Button1 As C1.Win.C1Input.C1Button
+    Friend WithEvents CCT As C1.Win.C1List.C1Combo
+    Friend WithEvents STT As C1.Win.C1List.C1Combo
+    Friend WithEvents C1Label50 As C1.Win.C1Input.C1Label
+    Friend WithEvents C1Label51 As C1.Win.C1Input.C1Label
+    Friend WithEvents C1Label43 As C1.Win.C1Input.C1Label
+    Friend WithEvents rlrr As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents RET As System.Windows.Forms.ComboBox
+    Friend WithEvents C1DockingTabPage7 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents C1Label44 As C1.Win.C1Input.C1Label
+    Friend WithEvents C1Label45 As C1.Win.C1Input.C1Label
+    Friend WithEvents rlrd As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label46 As C1.Win.C1Input.C1Label
+    Friend WithEvents RAMTR As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label47 As C1.Win.C1Input.C1Label
+    Friend WithEvents RAMTD As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents C1Label48 As C1.Win.C1Input.C1Label
+
     Friend WithEvents RDT As C1.Win.C1Input.C1DateEdit
     Friend WithEvents C1Label49 As C1.Win.C1Input.C1Label
     Friend WithEvents RRMK As C1.Win.C1Input.C1TextBox

@@ -1,14 +1,14 @@
 Imports System.Data.SqlClient
 Public Class COMP_ADD
-    Dim KKKK As Object
+    Dim DBFILE As Object
     Dim CNNREP1, cnnq As New SqlConnection
-    Dim SQLSTAT, SOFCODE, OLDNM, HHHK As Object
+    Dim SQLSTAT, SOFCODE, OLDNM, RENAMING As Object
     Private Sub COMP_ADD_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         If IsFormOpen("MDIMAIN") Then Me.MdiParent = MDIMAIN
-        KKKK = DRVX + "\JMKEMS\EXPORT4.MDF"
-        CNNREP1 = New SqlConnection("SERVER=SQLNCLI10;AttachDBFileName=" & KKKK & ";Data Source=" & DATA_sRV & ";Uid=sa; Pwd=" & "YOUR_DB_PASSWORD" & ";")
+        DBFILE = DRVX + "\JMKEMS\EXPORT4.MDF"
+        CNNREP1 = New SqlConnection("SERVER=SQLNCLI10;AttachDBFileName=" & DBFILE & ";Data Source=" & DATA_sRV & ";Uid=sa; Pwd=" & "YOUR_DB_PASSWORD" & ";")
         cnnq = New SqlConnection("Server=" & DATA_sRV & ";Database=Master;Uid=sa; Pwd=" & "YOUR_DB_PASSWORD" & ";")
 
         SOFCODE = ""
@@ -24,7 +24,7 @@ Public Class COMP_ADD
             CSHNM.ReadOnly = False
             C1Button3.Visible = False
         End If
-        HHHK = 0
+        RENAMING = 0
 
         Me.WindowState = FormWindowState.Normal
         Me.WindowState = FormWindowState.Maximized
@@ -75,7 +75,7 @@ Public Class COMP_ADD
         End If
     End Sub
     Private Sub CONM_LostFocus(sender As Object, e As EventArgs) Handles CONM.LostFocus
-        If commod = 1 And HHHK = 0 Then
+        If commod = 1 And RENAMING = 0 Then
             CADD.Text = ""
             HEDR.Text = ""
             FOTR.Text = ""
@@ -161,9 +161,9 @@ Public Class COMP_ADD
     End Sub
 
     Private Sub C1Button1_Click(sender As Object, e As EventArgs) Handles C1Button1.Click
-        Dim CNGT As Object
+        Dim DUPLICATE As Object
         Dim cmd11 As SqlCommand
-        CNGT = 0
+        DUPLICATE = 0
         If Len(Trim(CONM.Text)) <> 0 And Len(Trim(CPAS.Text)) <> 0 And Len(Trim(CSHNM.Text)) <> 0 And commod = 0 Then
             SQLSTAT = "SELECT * FROM COMPFILE WHERE COMP_NAME=@COMP_NAME"
             Dim CGBASE As SqlDataAdapter
@@ -174,14 +174,14 @@ Public Class COMP_ADD
             CGBASE.Fill(CGDSET, "COMPFILE")
             If Me.BindingContext(CGDSET, "COMPFILE").Count >= 1 Then
                 Beep()
-                CNGT = 1
+                DUPLICATE = 1
                 MsgBox("Company Already Exists you cannot Add Again Change Something.....", vbCritical, "Duplicate Company...")
                 CONM.Focus()
             End If
-            If CNGT = 0 Then
-                Dim RRRR As Object
-                RRRR = "INSERT INTO COMPFILE ([COMP_NAME],[COMP_ADD],[COMP_HEAD],[COMP_FOOT],[COMPCODE],[COMP_PLACE],[COMP_PASS],[COMP_LOG]) VALUES (@COMP_NAME,@COMP_ADD,@COMP_HEAD,@COMP_FOOT,@COMPCODE,@COMP_PLACE,@COMP_PASS,@COMP_LOG)"
-                cmd11 = New SqlCommand(RRRR, CNNREP1)
+            If DUPLICATE = 0 Then
+                Dim INSSTR As Object
+                INSSTR = "INSERT INTO COMPFILE ([COMP_NAME],[COMP_ADD],[COMP_HEAD],[COMP_FOOT],[COMPCODE],[COMP_PLACE],[COMP_PASS],[COMP_LOG]) VALUES (@COMP_NAME,@COMP_ADD,@COMP_HEAD,@COMP_FOOT,@COMPCODE,@COMP_PLACE,@COMP_PASS,@COMP_LOG)"
+                cmd11 = New SqlCommand(INSSTR, CNNREP1)
                 cmd11.Parameters.AddWithValue("@COMP_NAME", CONM.Text)
                 cmd11.Parameters.AddWithValue("@COMP_ADD", CADD.Text)
                 cmd11.Parameters.AddWithValue("@COMP_HEAD", HEDR.Text)
@@ -213,16 +213,16 @@ Public Class COMP_ADD
             CGBASE.Fill(CGDSET, "COMPFILE")
             If Me.BindingContext(CGDSET, "COMPFILE").Count >= 1 And CONM.Text <> OLDNM Then
                 Beep()
-                CNGT = 1
+                DUPLICATE = 1
                 MsgBox("Company Already Exists you cannot Add Again Change Something.....", vbCritical, "Duplicate Company...")
                 CONM.Focus()
             End If
-            If CNGT = 0 Then
-                Dim RRRR, QQQQ As Object
+            If DUPLICATE = 0 Then
+                Dim INSSTR, DELSTR As Object
                 Dim cmd01 As SqlCommand
-                QQQQ = "DELETE FROM COMPFILE WHERE COMP_NAME=@OLD_NAME"
-                RRRR = "INSERT INTO COMPFILE ([COMP_NAME],[COMP_ADD],[COMP_HEAD],[COMP_FOOT],[COMPCODE],[COMP_PLACE],[COMP_PASS],[COMP_LOG]) VALUES (@COMP_NAME,@COMP_ADD,@COMP_HEAD,@COMP_FOOT,@COMPCODE,@COMP_PLACE,@COMP_PASS,@COMP_LOG)"
-                cmd11 = New SqlCommand(RRRR, CNNREP1)
+                DELSTR = "DELETE FROM COMPFILE WHERE COMP_NAME=@OLD_NAME"
+                INSSTR = "INSERT INTO COMPFILE ([COMP_NAME],[COMP_ADD],[COMP_HEAD],[COMP_FOOT],[COMPCODE],[COMP_PLACE],[COMP_PASS],[COMP_LOG]) VALUES (@COMP_NAME,@COMP_ADD,@COMP_HEAD,@COMP_FOOT,@COMPCODE,@COMP_PLACE,@COMP_PASS,@COMP_LOG)"
+                cmd11 = New SqlCommand(INSSTR, CNNREP1)
                 cmd11.Parameters.AddWithValue("@COMP_NAME", CONM.Text)
                 cmd11.Parameters.AddWithValue("@COMP_ADD", CADD.Text)
                 cmd11.Parameters.AddWithValue("@COMP_HEAD", HEDR.Text)
@@ -231,7 +231,7 @@ Public Class COMP_ADD
                 cmd11.Parameters.AddWithValue("@COMP_PLACE", CADD2.Text)
                 cmd11.Parameters.AddWithValue("@COMP_PASS", CPAS.Text)
                 cmd11.Parameters.AddWithValue("@COMP_LOG", LFLNM.Text)
-                cmd01 = New SqlCommand(QQQQ, CNNREP1)
+                cmd01 = New SqlCommand(DELSTR, CNNREP1)
                 cmd01.Parameters.AddWithValue("@OLD_NAME", OLDNM)
 
                 CNNREP1.Open()
@@ -256,20 +256,20 @@ Public Class COMP_ADD
     End Sub
 
     Private Sub C1Button2_Click(sender As Object, e As EventArgs) Handles C1Button2.Click
-        Dim PGPC As Object
-        PGPC = 0
-        If PGPC = 0 And C1Button2.BackColor = Color.SkyBlue Then
+        Dim SWITCHED As Object
+        SWITCHED = 0
+        If SWITCHED = 0 And C1Button2.BackColor = Color.SkyBlue Then
             C1Button2.BackColor = Color.Green
             OLDNM = CONM.Text
-            HHHK = 1
-            PGPC = 1
+            RENAMING = 1
+            SWITCHED = 1
         End If
-        If PGPC = 0 And C1Button2.BackColor = Color.Green Then
+        If SWITCHED = 0 And C1Button2.BackColor = Color.Green Then
             C1Button2.BackColor = Color.SkyBlue
             OLDNM = ""
-            HHHK = 0
+            RENAMING = 0
 
-            PGPC = 1
+            SWITCHED = 1
         End If
     End Sub
 
@@ -278,26 +278,26 @@ Public Class COMP_ADD
 
             If MsgBox("If You Delete Company all document of this company will be destroyed......" + vbNewLine + "Are you Sure to delete Company....", vbQuestion + vbCritical + vbYesNo, "Message") = vbYes Then
 
-                Dim RRRR, QQQQ, qqqq1, qqqq2, qqwe, wew, pucuc, uuu, aReturnValue As Object
+                Dim DELSER, DELCONT, DELBSET, DELITEM, DELCOMP, DELMAIN, DELNGO, DELPIMAIN, DELPITRAN As Object
                 Dim cmd01, cmd02, cmd03, cmd04, cmd05, cmd06, cmd07, cmd08, cmd09 As SqlCommand
-                qqwe = "DELETE FROM COMPFILE WHERE COMPCODE=@CODE"
-                qqqq1 = "DELETE FROM EXPORT_BSET WHERE EXPORT_COMP_CODE=@CODE"
-                QQQQ = "DELETE FROM EXPORT_CONT WHERE EXPORT_COMP_CODE=@CODE"
-                qqqq2 = "DELETE FROM EXPORT_ITEM WHERE EXPORT_COMP_CODE=@CODE"
-                wew = "DELETE FROM EXPORT_MAIN WHERE EXPORT_COMP_CODE=@CODE"
-                pucuc = "DELETE FROM EXPORT_NGO WHERE EXPORT_COMP_CODE=@CODE"
-                uuu = "DELETE FROM PI_MAIN WHERE PI_COMP_CODE=@CODE"
-                aReturnValue = "DELETE FROM PI_TRAN WHERE PI_COMP_CODE=@CODE"
-                RRRR = "DELETE FROM SERMAST WHERE SER_COMPCODE=@CODE"
-                cmd01 = New SqlCommand(qqwe, CNNREP1)
-                cmd02 = New SqlCommand(qqqq1, CNNREP1)
-                cmd03 = New SqlCommand(QQQQ, CNNREP1)
-                cmd04 = New SqlCommand(qqqq2, CNNREP1)
-                cmd05 = New SqlCommand(wew, CNNREP1)
-                cmd06 = New SqlCommand(pucuc, CNNREP1)
-                cmd07 = New SqlCommand(uuu, CNNREP1)
-                cmd08 = New SqlCommand(aReturnValue, CNNREP1)
-                cmd09 = New SqlCommand(RRRR, CNNREP1)
+                DELCOMP = "DELETE FROM COMPFILE WHERE COMPCODE=@CODE"
+                DELBSET = "DELETE FROM EXPORT_BSET WHERE EXPORT_COMP_CODE=@CODE"
+                DELCONT = "DELETE FROM EXPORT_CONT WHERE EXPORT_COMP_CODE=@CODE"
+                DELITEM = "DELETE FROM EXPORT_ITEM WHERE EXPORT_COMP_CODE=@CODE"
+                DELMAIN = "DELETE FROM EXPORT_MAIN WHERE EXPORT_COMP_CODE=@CODE"
+                DELNGO = "DELETE FROM EXPORT_NGO WHERE EXPORT_COMP_CODE=@CODE"
+                DELPIMAIN = "DELETE FROM PI_MAIN WHERE PI_COMP_CODE=@CODE"
+                DELPITRAN = "DELETE FROM PI_TRAN WHERE PI_COMP_CODE=@CODE"
+                DELSER = "DELETE FROM SERMAST WHERE SER_COMPCODE=@CODE"
+                cmd01 = New SqlCommand(DELCOMP, CNNREP1)
+                cmd02 = New SqlCommand(DELBSET, CNNREP1)
+                cmd03 = New SqlCommand(DELCONT, CNNREP1)
+                cmd04 = New SqlCommand(DELITEM, CNNREP1)
+                cmd05 = New SqlCommand(DELMAIN, CNNREP1)
+                cmd06 = New SqlCommand(DELNGO, CNNREP1)
+                cmd07 = New SqlCommand(DELPIMAIN, CNNREP1)
+                cmd08 = New SqlCommand(DELPITRAN, CNNREP1)
+                cmd09 = New SqlCommand(DELSER, CNNREP1)
                 cmd01.Parameters.AddWithValue("@CODE", CSHNM.Text)
                 cmd02.Parameters.AddWithValue("@CODE", CSHNM.Text)
                 cmd03.Parameters.AddWithValue("@CODE", CSHNM.Text)

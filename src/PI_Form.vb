@@ -50,10 +50,10 @@ Public Class PI_Form
         ' depend on it.
         PIGRID.AddRows(100)
         PIGRID.RowHeight = 20
-        Dim ATASFONT As New Font(PIGRID.Font.FontFamily, 10)
+        Dim GRIDFONT As New Font(PIGRID.Font.FontFamily, 10)
         Dim zz As Integer
         For zz = 0 To 6
-            PIGRID.Splits(0).DisplayColumns(zz).Style.Font = ATASFONT
+            PIGRID.Splits(0).DisplayColumns(zz).Style.Font = GRIDFONT
         Next
         '''''COL 3
         PIGRID.Columns(3).NumberFormat = "FormatText Event"
@@ -379,24 +379,24 @@ Public Class PI_Form
         End If
     End Sub
     Private Sub PIGRID_RowColChange(ByVal sender As Object, ByVal e As C1.Win.C1TrueDBGrid.RowColChangeEventArgs) Handles PIGRID.RowColChange
-        Dim aagam, cell As Object
-        aagam = 0
+        Dim AMT, cell As Object
+        AMT = 0
         cell = e.LastRow
         ' On leaving the Qty, Rate or Amount column, Amount is recomputed as Qty times Rate for
         ' the row just left. Qty 2.5 at rate 400 gives 1000. If either value is null, Amount
         ' becomes 0, so a value typed by hand into Amount is overwritten.
         If (e.LastCol = 3) Or (e.LastCol = 4) Or (e.LastCol = 5) Then
             If Not (IsDBNull(PIGRID.Item(cell, 3))) And Not (IsDBNull(PIGRID.Item(cell, 4))) Then
-                aagam = PIGRID.Item(cell, 3) * PIGRID.Item(cell, 4)
+                AMT = PIGRID.Item(cell, 3) * PIGRID.Item(cell, 4)
             End If
-            PIGRID.Item(cell, 5) = aagam
+            PIGRID.Item(cell, 5) = AMT
         End If
         ' Totals are recomputed on every cell move, not only after an edit.
         GRDTOT()
     End Sub
     Private Sub C1Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C1Button2.Click
-        Dim FUKKAN As Object = MsgBox("Are you Sure to delete....", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Deletion...")
-        If FUKKAN = vbYes Then
+        Dim ANSWER As Object = MsgBox("Are you Sure to delete....", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Deletion...")
+        If ANSWER = vbYes Then
             Dim comm1, comm2 As String
             ' Deletes the header and its lines for the series and number currently on screen.
             ' Nothing checks that such an invoice exists first.

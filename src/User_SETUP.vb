@@ -123,8 +123,11 @@ Public Class USER_SETUP
             Dim SQLcmd1 = New SqlCommand(str, SQLCNN)
             SQLcmd1.Parameters.AddWithValue("@UNAME", UNM.Text)
             SQLCNN.Open()
-            SQLcmd1.ExecuteNonQuery()
-            SQLCNN.Close()
+            Try
+                SQLcmd1.ExecuteNonQuery()
+            Finally
+                SQLCNN.Close()
+            End Try
             Beep()
             MsgBox("User Deleted...Done.....", MsgBoxStyle.Information, "Caution...")
             UPICK()

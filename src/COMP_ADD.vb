@@ -236,12 +236,7 @@ Public Class COMP_ADD
 
                 CNNREP1.Open()
                 Try
-                    Dim trn As SqlTransaction = CNNREP1.BeginTransaction()
-                    cmd01.Transaction = trn
-                    cmd11.Transaction = trn
-                    cmd01.ExecuteNonQuery()
-                    cmd11.ExecuteNonQuery()
-                    trn.Commit()
+                    ExecuteTogether(cmd01, cmd11)
                 Finally
                     CNNREP1.Close()
                 End Try

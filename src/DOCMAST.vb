@@ -141,17 +141,7 @@ Public Class DOCMAST
         ' Opening a connection that is already open throws, so it is closed first.
         If SQLCNN.State = ConnectionState.Open Then SQLCNN.Close()
         SQLCNN.Open()
-        Dim SQLTRN As SqlClient.SqlTransaction = SQLCNN.BeginTransaction()
-        SQLUPDATECOMD.Transaction = SQLTRN
-        SQLINSERTCMD.Transaction = SQLTRN
-        Try
-            SQLUPDATECOMD.ExecuteNonQuery()
-            SQLINSERTCMD.ExecuteNonQuery()
-            SQLTRN.Commit()
-        Catch
-            SQLTRN.Rollback()
-            Throw
-        End Try
+        ExecuteTogether(SQLUPDATECOMD, SQLINSERTCMD)
         SQLCNN.Close()
         Beep()
         ' Reloads the list so the saved name shows in the drop-down.

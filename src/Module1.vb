@@ -69,6 +69,23 @@ Module Module1
             supvx = supvx + Chr(Asc(Mid(bx, i, 1)) + (100 + i))
         Next
     End Sub
+    ''' <summary>
+    ''' Runs the commands in order in one transaction on their open connection, so a save that
+    ''' deletes a row and inserts it again keeps the old row when the insert fails.
+    ''' </summary>
+    Public Sub ExecuteTogether(ByVal ParamArray cmds() As SqlClient.SqlCommand)
+        Dim trn As SqlClient.SqlTransaction = cmds(0).Connection.BeginTransaction()
+        Try
+            For Each cmd As SqlClient.SqlCommand In cmds
+                cmd.Transaction = trn
+                cmd.ExecuteNonQuery()
+            Next
+            trn.Commit()
+        Catch
+            trn.Rollback()
+            Throw
+        End Try
+    End Sub
     Public Function IsFormOpen(ByVal sFormName As String) As Boolean
 
         Dim frm As Form

@@ -92,20 +92,8 @@ Public Class SER_FORM
         SERCOMD.Parameters.AddWithValue("@TYPE", S_POST.Text)
         SERCOMD.Parameters.AddWithValue("@COMPCODE", Convert.ToString(SOFT_CODE))
         SQLCNN.Open()
-        Dim SERTRAN As SqlClient.SqlTransaction = Nothing
         Try
-            SERTRAN = SQLCNN.BeginTransaction()
-            SQLCMD.Transaction = SERTRAN
-            SERCOMD.Transaction = SERTRAN
-
-            SQLCMD.ExecuteNonQuery()
-
-            SERCOMD.ExecuteNonQuery()
-
-            SERTRAN.Commit()
-        Catch
-            If SERTRAN IsNot Nothing Then SERTRAN.Rollback()
-            Throw
+            ExecuteTogether(SQLCMD, SERCOMD)
         Finally
             SQLCNN.Close()
         End Try

@@ -96,16 +96,8 @@ Public Class USER_SETUP
                 SQLcmd2.Parameters.AddWithValue("@UROLE", urol.Text)
                 SQLcmd2.Parameters.AddWithValue("@UPASS", NEW_PASS)
                 SQLCNN.Open()
-                Dim SQLtrn As SqlTransaction = SQLCNN.BeginTransaction()
                 Try
-                    SQLcmd1.Transaction = SQLtrn
-                    SQLcmd2.Transaction = SQLtrn
-                    SQLcmd1.ExecuteNonQuery()
-                    SQLcmd2.ExecuteNonQuery()
-                    SQLtrn.Commit()
-                Catch
-                    SQLtrn.Rollback()
-                    Throw
+                    ExecuteTogether(SQLcmd1, SQLcmd2)
                 Finally
                     SQLCNN.Close()
                 End Try

@@ -128,19 +128,11 @@ Public Class mastForm
         ' SqlConnection.Open throws if the connection is already open, so it is closed first.
         If SQLCNN.State = ConnectionState.Open Then SQLCNN.Close()
         SQLCNN.Open()
-        Dim TRN As SqlTransaction = SQLCNN.BeginTransaction()
-        CMD.Transaction = TRN
-        CMD1.Transaction = TRN
         Try
-            CMD.ExecuteNonQuery()
-            CMD1.ExecuteNonQuery()
-            TRN.Commit()
-        Catch
-            TRN.Rollback()
+            ExecuteTogether(CMD, CMD1)
+        Finally
             SQLCNN.Close()
-            Throw
         End Try
-        SQLCNN.Close()
         Beep()
         ' Reloads the list so the saved entry shows in PNM.
         DPICK()

@@ -836,16 +836,16 @@ Public Class PI_Form
         Dim xx As String
         Dim cmd1 As OleDbCommand
         Dim ik As Object
-        ' With no item lines found, EMS_PI is only cleared and not refilled.
+        ' EMS_PI is used as a scratch table. All of its rows are removed, then one row is
+        ' written for each item line, and every row repeats the header and company fields. With
+        ' no item lines found, EMS_PI is only cleared and not refilled.
+        xx = "DELETE FROM EMS_PI"
+        If CNNREPX.State = ConnectionState.Open Then CNNREPX.Close()
+        CNNREPX.Open()
+        cmd1 = New OleDbCommand(xx, CNNREPX)
+        Dim abcd As Integer = cmd1.ExecuteNonQuery()
+        CNNREPX.Close()
         If xco <> 0 Then
-            ' EMS_PI is used as a scratch table. All of its rows are removed, then one row is
-            ' written for each item line, and every row repeats the header and company fields.
-            xx = "DELETE FROM EMS_PI"
-            If CNNREPX.State = ConnectionState.Open Then CNNREPX.Close()
-            CNNREPX.Open()
-            cmd1 = New OleDbCommand(xx, CNNREPX)
-            Dim abcd As Integer = cmd1.ExecuteNonQuery()
-            CNNREPX.Close()
             CNNREPX.Open()
             ' OleDb parameters are matched by position, not by name. The order of the AddWithValue
             ' calls must follow the column list in the INSERT exactly.
@@ -881,12 +881,6 @@ Public Class PI_Form
                 cmd2.Parameters.AddWithValue("@CLOGO", Convert.ToString(COLOGO))
                 Dim ctr = cmd2.ExecuteNonQuery()
             Next
-            CNNREPX.Close()
-        Else
-            If CNNREPX.State = ConnectionState.Open Then CNNREPX.Close()
-            CNNREPX.Open()
-            cmd1 = New OleDbCommand("DELETE FROM EMS_PI", CNNREPX)
-            cmd1.ExecuteNonQuery()
             CNNREPX.Close()
         End If
     End Sub

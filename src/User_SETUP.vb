@@ -4,7 +4,7 @@ Imports C1.Win.C1Input
 Imports C1.Win.C1List
 
 Public Class USER_SETUP
-    Dim OLD_PASS, NEW_PASS, psss
+    Dim OLD_PASS, NEW_PASS
     Private Sub USER_SETUP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With urol
             .DataMode = DataModeEnum.AddItem
@@ -48,8 +48,8 @@ Public Class USER_SETUP
             XBM.Position = 1
             With dS2.Tables("UFILE").Rows(XBM.Position)
                 urol.Text = .Item("UROLE")
-                psss = .Item("UPASS")
-                pCNVT()
+                ' The stored password is not shown; saving asks for it again.
+                U_PASS.Text = ""
             End With
         End If
     End Sub
@@ -64,17 +64,6 @@ Public Class USER_SETUP
     End Sub
     Private Sub UNM_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
         USRCH()
-    End Sub
-    Private Sub pCNVT()
-        Dim lpass1 = Trim$(psss)
-        Dim lengy1 = Len(lpass1)
-        Dim TempC
-        Dim TempS = ""
-        For I = 1 To lengy1
-            TempC = CStr(Chr(Asc(Mid(lpass1, I, 1)) - (100 + I)))
-            TempS = TempS + TempC
-        Next I
-        U_PASS.Text = ""
     End Sub
 #End Region
     Private Sub C1Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C1Button1.Click

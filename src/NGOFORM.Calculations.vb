@@ -155,8 +155,8 @@ Partial Public Class NGOFORM
         XY = DateDiff(DateInterval.Day, FBND.Value, DUD.Value)
 AA2:
         ' XY is the day count from the bank negotiation date to the due date. It falls back to 1
-        ' when no due date is entered, so the division always has a divisor.
-        BI.Value = (TAMTR.Value * ROI.Value / 100) / XY * 365
+        ' when no due date is entered. The interest runs for XY days of a 365-day year.
+        BI.Value = (TAMTR.Value * ROI.Value / 100) * XY / 365
     End Sub
 
     Private Sub BI_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BI.TextChanged
@@ -192,7 +192,7 @@ AA2:
         DUD.Value = DateAdd(DateInterval.Day, NOD.Value, EFD.Value)
         XY = DateDiff(DateInterval.Day, FBND.Value, DUD.Value)
 AA2:
-        BI.Value = (TAMTR.Value * ROI.Value / 100) / XY * 365
+        BI.Value = (TAMTR.Value * ROI.Value / 100) * XY / 365
     End Sub
 
     Private Sub EFD_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EFD.TextChanged
@@ -212,7 +212,7 @@ AA2:
         If Len(Trim(DUD.Text)) = 0 Then GoTo AA2
         XY = DateDiff(DateInterval.Day, FBND.Value, DUD.Value)
 AA2:
-        BI.Value = (TAMTR.Value * ROI.Value / 100) / XY * 365
+        BI.Value = (TAMTR.Value * ROI.Value / 100) * XY / 365
     End Sub
 
     Private Sub IAIV_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IAIV.TextChanged

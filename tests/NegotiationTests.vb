@@ -47,7 +47,7 @@ Public Class NegotiationTests
         f.fax.Text = "0443 2222"
         ' The due date is the B/L date plus 60 days; the interest runs over the 50 days from the FBN date.
         Assert.AreEqual("30/04/2024", f.DUD.Text)
-        Assert.AreEqual(825000 * 10 / 100 / 50 * 365, f.BI.Value)
+        Assert.AreEqual(825000 * 10 / 100 * 50 / 365, f.BI.Value)
         f.C1Button1.PerformClick()
 
         Dim r = Ngo("NGO-1").Rows.Cast(Of DataRow).Single()
@@ -60,8 +60,8 @@ Public Class NegotiationTests
         Assert.AreEqual(#5/6/2024#, r("BRC_DATE"))
         Assert.AreEqual(60, r("TERM_NO_OF_DAYS"))
         Assert.AreEqual(825000D, r("BANK_TOTAL_AMT_IN_RS"))
-        Assert.AreEqual(602250D, r("BANK_INTEREST"))
-        Assert.AreEqual(221250D, r("BANK_NET_AMOUNT"))
+        Assert.AreEqual(11301.37D, r("BANK_INTEREST"))
+        Assert.AreEqual(812198.63D, r("BANK_NET_AMOUNT"))
         Assert.AreEqual(20500D, r("COM_AMT_IN_RS"))
         Assert.AreEqual(226875D, r("CONSI_INS_PREMIUM"))
         Assert.AreEqual(562625D, r("BANK_FOB_VALUE_RS"))
@@ -76,8 +76,8 @@ Public Class NegotiationTests
         Assert.AreEqual("11/03/2024", f.FBND.Text)
         Assert.AreEqual("30/04/2024", f.DUD.Text)
         Assert.AreEqual("02/05/2024", f.RDT.Text)
-        Assert.AreEqual(602250.0, f.BI.Value)
-        Assert.AreEqual(221250.0, f.NAMT.Value)
+        Assert.AreEqual(11301.37, Math.Round(f.BI.Value, 2))
+        Assert.AreEqual(812198.63, Math.Round(f.NAMT.Value, 2))
         Assert.AreEqual(562625.0, f.fobvr.Value)
         Assert.AreEqual(578125.0, f.s_fobv.Value)
         Assert.AreEqual(82500.0, f.rlrr.Value)
@@ -107,7 +107,7 @@ Public Class NegotiationTests
         Type(f.DUD, "")
         Type(f.ERB, "80")
         Type(f.ROI, "5")
-        Assert.AreEqual(800000 * 5 / 100 / 1 * 365, f.BI.Value)
+        Assert.AreEqual(800000 * 5 / 100 * 1 / 365, f.BI.Value)
     End Sub
 
     ' UPDATE replaces the invoice's row; Delete answered No leaves it.

@@ -111,76 +111,76 @@ Partial Public Class EXForm
             ' Closing first means the Open below never runs on a connection that is already open.
             If SQLCNN.State = ConnectionState.Open Then SQLCNN.Close()
             SQLCNN.Open()
-            ' The deletes and the new main row commit together in this transaction, before the
-            ' second transaction starts.
+            ' The deletes, the new main row, the header update and the item, container and
+            ' document-set rows commit together in this transaction; a failure rolls them all back.
             Dim SQLT1 As SqlTransaction = SQLCNN.BeginTransaction
-            Dim CSQLQ11 As New SqlCommand(SQLQ11, SQLCNN, SQLT1)
-            Dim CSQLQ12 As New SqlCommand(SQLQ12, SQLCNN, SQLT1)
-            Dim CSQLQ13 As New SqlCommand(SQLQ13, SQLCNN, SQLT1)
-            Dim CSQLQ14 As New SqlCommand(SQLQ14, SQLCNN, SQLT1)
-            ' The same three values fill @p0 to @p2 in each delete.
-            AddExportParameters(CSQLQ11, SOFT_CODE, EXSC.Text, EXSCN.Value)
-            AddExportParameters(CSQLQ12, SOFT_CODE, EXSC.Text, EXSCN.Value)
-            AddExportParameters(CSQLQ13, SOFT_CODE, EXSC.Text, EXSCN.Value)
-            AddExportParameters(CSQLQ14, SOFT_CODE, EXSC.Text, EXSCN.Value)
-            CSQLQ11.ExecuteNonQuery()
-            CSQLQ12.ExecuteNonQuery()
-            CSQLQ13.ExecuteNonQuery()
-            CSQLQ14.ExecuteNonQuery()
-            Dim CSQLQ As New SqlCommand(SQLQ, SQLCNN, SQLT1)
-            ' These 58 values fill @p0 to @p57 by position, so their order must follow the column
-            ' list in SQLQ.
-            AddExportParameters(CSQLQ, SOFT_CODE, EXSC.Text, EXSCN.Value, EX_INVNO.Text, XRCVD.Value, EX_BON.Text, EX_REFNO.Text, EXNAM.Text, EXADD.Text, EX_BUY.Text, _
-                EX_BUYADD.Text, EX_CONSI.Text, EX_CONSIADD.Text, EX_NOT1.Text, EX_NOT1ADD.Text, EX_NOT2.Text, EX_NOT2ADD.Text, EX_LCOB.Text, EX_LCOBADD.Text, EX_AGNT.Text, _
-                EX_AGNTADD.Text, EX_LCAB.Text, EX_LCABADD.Text, EX_PTERM.Text, EX_DRAFT1.Text, EX_DRAFT2.Text, EX_DOINV.Text, EX_DOCOO.Text, EX_BLINS.Text, EX_LCAMT.Value, _
-                EX_AGNTCOM.Value, EX_CUR.Text, EX_LCW.Text, EX_SHIPM.Text, EX_SHIPL.Text, EX_SHIPLADD.Text, EX_NOAPOD.Text, EX_NOAPODADD.Text, EX_NOCA.Text, EX_NOCAADD.Text, _
-                EX_PCBY.Text, EX_PORBP.Text, EX_VLNO.Text, EX_POLD.Text, EX_POD.Text, EX_FDEST.Text, EX_COOG.Text, EX_COFD.Text, EX_BLNO.Text, BRCVD.Value, _
-                EX_GRFN.Text, EX_NOCT.Value, EX_FR.Value, EX_THC.Value, EX_TINVAMT.Value, EX_RCACNO.Text, EX_RCACDT.Value, EX_RCACQ.Value)
-            CSQLQ.ExecuteNonQuery()
-            SQLT1.Commit()
-            SQLCNN.Close()
-            SQLCNN.Open()
-            Dim SQLT2 As SqlTransaction = SQLCNN.BeginTransaction
-            Dim CSQLQU As New SqlCommand(SQLQU, SQLCNN, SQLT2)
-            ' The first 29 values fill the SET list, and the last three fill the WHERE keys @p29
-            ' to @p31. Adding a column means shifting those key numbers.
-            AddExportParameters(CSQLQU, EX_FCR.Value, EX_FAD.Value, EX_FARS.Value, EX_SBNO.Text, EX_CSNO.Text, EX_MO.Value, EX_BR.Value, EX_DD.Value, EX_OG.Value, EX_LG.Value, _
-                EX_LB.Value, EX_BC1.Text, EX_BC2.Text, EX_BC3.Text, EX_BC4.Text, EX_INS.Text, EX_INSADD.Text, EX_POLNO.Text, EX_LADV.Value, EX_LOTH.Text, _
-                EX_LOTHAMT.Value, EX_DOPL.Text, EX_COTYPE.Text, EX_INSR.Value, EX_INSAMT.Value, EX_PKMOD.Text, LRCVD.Value, SRCVD.Value, ifr.Text, SOFT_CODE, _
-                EXSC.Text, EXSCN.Value)
-            CSQLQU.ExecuteNonQuery()
-            If C > 0 Then
-                For II = 1 To C
-                    Dim SQLQINS As Object = "INSERT INTO EXPORT_ITEM ([EXPORT_COMP_CODE],[IT_SRL],[IT_DESC],[IT_PACK],[IT_NO_OF_BAGS],[IT_NET_WT_PER_BAG],[IT_GROSS_WT_PER_BAG],[IT_TARE_WT_PER_BAG],[IT_NET_WT],[IT_GROSS_WT],[IT_TARE_WT],[IT_RATE],[IT_AMOUNT],[EXPORT_SER],[EXPORT_SCN],[EXPORT_MAINBIL]) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12,@p13,@p14,@p15)"
-                    Dim CSQLQINS As New SqlCommand(SQLQINS, SQLCNN, SQLT2)
-                    ' II becomes IT_SRL, so item serials restart at 1 on every save and have no
-                    ' gaps.
-                    AddExportParameters(CSQLQINS, SOFT_CODE, II, XINO(II), XIT(II), XBAGS(II), XNWB(II), XGWB(II), XTWB(II), XNWT(II), XGWT(II), XTWT(II), XRATE(II), XAMT(II), EXSC.Text, EXSCN.Value, EX_INVNO.Text)
-                    CSQLQINS.ExecuteNonQuery()
-                Next
-            End If
-            If CS > 0 Then
-                For II = 1 To CS
-                    Dim SQLQCINS As Object = "INSERT INTO EXPORT_CONT ([EXPORT_COMP_CODE],[EXPORT_SER],[EXPORT_SCN],[EXPORT_MAINBIL],[C_SRL],[C_CONTNO],[C_SEALNO],[C_BAGS]) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
-                    Dim CSQLQCINS As New SqlCommand(SQLQCINS, SQLCNN, SQLT2)
-                    AddExportParameters(CSQLQCINS, SOFT_CODE, EXSC.Text, EXSCN.Value, EX_INVNO.Text, II, XCS(II), XCN(II), XCSN(II))
-                    CSQLQCINS.ExecuteNonQuery()
-                Next
-            End If
-            If BS > 0 Then
-                For II = 1 To BS
-                    Dim SQLQBINS As Object = "INSERT INTO EXPORT_BSET ([EXPORT_COMP_CODE],[EXPORT_SER],[EXPORT_SCN],[EXPORT_MAINBIL],[BS_SRL],[BS_DOC],[BS_ORG],[BS_DUP]) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
-                    Dim CSQLQBINS As New SqlCommand(SQLQBINS, SQLCNN, SQLT2)
-                    AddExportParameters(CSQLQBINS, SOFT_CODE, EXSC.Text, EXSCN.Value, EX_INVNO.Text, II, XBST(II), XBO(II), XBD(II))
-                    CSQLQBINS.ExecuteNonQuery()
-                Next
-            End If
-            ' The header update and all item, container and document-set rows commit together
-            ' here.
-            SQLT2.Commit()
+            Try
+                Dim CSQLQ11 As New SqlCommand(SQLQ11, SQLCNN, SQLT1)
+                Dim CSQLQ12 As New SqlCommand(SQLQ12, SQLCNN, SQLT1)
+                Dim CSQLQ13 As New SqlCommand(SQLQ13, SQLCNN, SQLT1)
+                Dim CSQLQ14 As New SqlCommand(SQLQ14, SQLCNN, SQLT1)
+                ' The same three values fill @p0 to @p2 in each delete.
+                AddExportParameters(CSQLQ11, SOFT_CODE, EXSC.Text, EXSCN.Value)
+                AddExportParameters(CSQLQ12, SOFT_CODE, EXSC.Text, EXSCN.Value)
+                AddExportParameters(CSQLQ13, SOFT_CODE, EXSC.Text, EXSCN.Value)
+                AddExportParameters(CSQLQ14, SOFT_CODE, EXSC.Text, EXSCN.Value)
+                CSQLQ11.ExecuteNonQuery()
+                CSQLQ12.ExecuteNonQuery()
+                CSQLQ13.ExecuteNonQuery()
+                CSQLQ14.ExecuteNonQuery()
+                Dim CSQLQ As New SqlCommand(SQLQ, SQLCNN, SQLT1)
+                ' These 58 values fill @p0 to @p57 by position, so their order must follow the column
+                ' list in SQLQ.
+                AddExportParameters(CSQLQ, SOFT_CODE, EXSC.Text, EXSCN.Value, EX_INVNO.Text, XRCVD.Value, EX_BON.Text, EX_REFNO.Text, EXNAM.Text, EXADD.Text, EX_BUY.Text, _
+                    EX_BUYADD.Text, EX_CONSI.Text, EX_CONSIADD.Text, EX_NOT1.Text, EX_NOT1ADD.Text, EX_NOT2.Text, EX_NOT2ADD.Text, EX_LCOB.Text, EX_LCOBADD.Text, EX_AGNT.Text, _
+                    EX_AGNTADD.Text, EX_LCAB.Text, EX_LCABADD.Text, EX_PTERM.Text, EX_DRAFT1.Text, EX_DRAFT2.Text, EX_DOINV.Text, EX_DOCOO.Text, EX_BLINS.Text, EX_LCAMT.Value, _
+                    EX_AGNTCOM.Value, EX_CUR.Text, EX_LCW.Text, EX_SHIPM.Text, EX_SHIPL.Text, EX_SHIPLADD.Text, EX_NOAPOD.Text, EX_NOAPODADD.Text, EX_NOCA.Text, EX_NOCAADD.Text, _
+                    EX_PCBY.Text, EX_PORBP.Text, EX_VLNO.Text, EX_POLD.Text, EX_POD.Text, EX_FDEST.Text, EX_COOG.Text, EX_COFD.Text, EX_BLNO.Text, BRCVD.Value, _
+                    EX_GRFN.Text, EX_NOCT.Value, EX_FR.Value, EX_THC.Value, EX_TINVAMT.Value, EX_RCACNO.Text, EX_RCACDT.Value, EX_RCACQ.Value)
+                CSQLQ.ExecuteNonQuery()
+                Dim CSQLQU As New SqlCommand(SQLQU, SQLCNN, SQLT1)
+                ' The first 29 values fill the SET list, and the last three fill the WHERE keys @p29
+                ' to @p31. Adding a column means shifting those key numbers.
+                AddExportParameters(CSQLQU, EX_FCR.Value, EX_FAD.Value, EX_FARS.Value, EX_SBNO.Text, EX_CSNO.Text, EX_MO.Value, EX_BR.Value, EX_DD.Value, EX_OG.Value, EX_LG.Value, _
+                    EX_LB.Value, EX_BC1.Text, EX_BC2.Text, EX_BC3.Text, EX_BC4.Text, EX_INS.Text, EX_INSADD.Text, EX_POLNO.Text, EX_LADV.Value, EX_LOTH.Text, _
+                    EX_LOTHAMT.Value, EX_DOPL.Text, EX_COTYPE.Text, EX_INSR.Value, EX_INSAMT.Value, EX_PKMOD.Text, LRCVD.Value, SRCVD.Value, ifr.Text, SOFT_CODE, _
+                    EXSC.Text, EXSCN.Value)
+                CSQLQU.ExecuteNonQuery()
+                If C > 0 Then
+                    For II = 1 To C
+                        Dim SQLQINS As Object = "INSERT INTO EXPORT_ITEM ([EXPORT_COMP_CODE],[IT_SRL],[IT_DESC],[IT_PACK],[IT_NO_OF_BAGS],[IT_NET_WT_PER_BAG],[IT_GROSS_WT_PER_BAG],[IT_TARE_WT_PER_BAG],[IT_NET_WT],[IT_GROSS_WT],[IT_TARE_WT],[IT_RATE],[IT_AMOUNT],[EXPORT_SER],[EXPORT_SCN],[EXPORT_MAINBIL]) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12,@p13,@p14,@p15)"
+                        Dim CSQLQINS As New SqlCommand(SQLQINS, SQLCNN, SQLT1)
+                        ' II becomes IT_SRL, so item serials restart at 1 on every save and have no
+                        ' gaps.
+                        AddExportParameters(CSQLQINS, SOFT_CODE, II, XINO(II), XIT(II), XBAGS(II), XNWB(II), XGWB(II), XTWB(II), XNWT(II), XGWT(II), XTWT(II), XRATE(II), XAMT(II), EXSC.Text, EXSCN.Value, EX_INVNO.Text)
+                        CSQLQINS.ExecuteNonQuery()
+                    Next
+                End If
+                If CS > 0 Then
+                    For II = 1 To CS
+                        Dim SQLQCINS As Object = "INSERT INTO EXPORT_CONT ([EXPORT_COMP_CODE],[EXPORT_SER],[EXPORT_SCN],[EXPORT_MAINBIL],[C_SRL],[C_CONTNO],[C_SEALNO],[C_BAGS]) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
+                        Dim CSQLQCINS As New SqlCommand(SQLQCINS, SQLCNN, SQLT1)
+                        AddExportParameters(CSQLQCINS, SOFT_CODE, EXSC.Text, EXSCN.Value, EX_INVNO.Text, II, XCS(II), XCN(II), XCSN(II))
+                        CSQLQCINS.ExecuteNonQuery()
+                    Next
+                End If
+                If BS > 0 Then
+                    For II = 1 To BS
+                        Dim SQLQBINS As Object = "INSERT INTO EXPORT_BSET ([EXPORT_COMP_CODE],[EXPORT_SER],[EXPORT_SCN],[EXPORT_MAINBIL],[BS_SRL],[BS_DOC],[BS_ORG],[BS_DUP]) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)"
+                        Dim CSQLQBINS As New SqlCommand(SQLQBINS, SQLCNN, SQLT1)
+                        AddExportParameters(CSQLQBINS, SOFT_CODE, EXSC.Text, EXSCN.Value, EX_INVNO.Text, II, XBST(II), XBO(II), XBD(II))
+                        CSQLQBINS.ExecuteNonQuery()
+                    Next
+                End If
+                SQLT1.Commit()
+            Catch
+                SQLT1.Rollback()
+                SQLCNN.Close()
+                Throw
+            End Try
             SQLCNN.Close()
             Beep()
-            ' The form is cleared only after both commits succeed. Any exception above leaves the
+            ' The form is cleared only after the commit succeeds. Any exception above leaves the
             ' entered data on screen.
             Call FLDBLK()
             Call GRIDBLANK()

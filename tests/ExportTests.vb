@@ -151,7 +151,8 @@ Public Class ExportTests
         Assert.AreEqual("RICE", f.IGRID(0, 1))
     End Sub
 
-    ' A declined Delete keeps the invoice; saving it again replaces its lines with those left in the grid.
+    ' A declined Delete keeps the invoice; saving it again replaces its lines with those left in the grid; a save that
+    ' fails on a container number too long for its column keeps them.
     <Test()> Public Sub DeclinedDeleteKeepsAndSavingAgainReplacesLines()
         Dim f = Open()
         Number(f, "JZ")
@@ -165,6 +166,10 @@ Public Class ExportTests
         Cells(f.IGRID, 1, 1, "")
         Click(f, f.C1Button1)
         Assert.AreEqual(1, Rows("EXPORT_MAIN", "JZ").Rows.Count)
+        Assert.AreEqual("RICE", Rows("EXPORT_ITEM", "JZ").Rows.Cast(Of DataRow).Single()("IT_DESC"))
+        Number(f, "JZ", "1")
+        Cells(f.CIGRID, 0, 1, New String("C"c, 101))
+        Assert.Throws(Of SqlClient.SqlException)(Sub() Click(f, f.C1Button1))
         Assert.AreEqual("RICE", Rows("EXPORT_ITEM", "JZ").Rows.Cast(Of DataRow).Single()("IT_DESC"))
     End Sub
 End Class

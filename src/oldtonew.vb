@@ -42,10 +42,9 @@ Public Class oldtonew
     ''' database, and then copies its parties, containers, negotiations and invoices.
     ''' </summary>
     Private Sub COMPICK()
-        ' Under On Error Resume Next a failing statement is skipped and the next one runs. An
-        ' error raised inside MFILEPICK, CMFILEPICK, NGOFILEPICK or EXFILEPICK ends that routine
-        ' and resumes here with the next call.
-        On Error Resume Next
+        ' A failing read or insert, here or inside MFILEPICK, CMFILEPICK, NGOFILEPICK or
+        ' EXFILEPICK, stops the copy at COPYERR, which closes SQLCNN and shows the error.
+        On Error GoTo COPYERR
         BOLLT = 0
         prcs = 0
         OLDCODE = ""
@@ -105,10 +104,14 @@ Public Class oldtonew
             ' code. MFILEPICK is not filtered by company and copies every party in the old file.
             MFILEPICK() : CMFILEPICK() : NGOFILEPICK() : EXFILEPICK()
         End If
+        Exit Sub
+COPYERR:
+        If SQLCNN.State = ConnectionState.Open Then SQLCNN.Close()
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Caution...")
     End Sub
     ''' <summary>
     ''' If this runs before an old file is attached, oldfF has no connection string. The failed read
-    ''' is skipped, OLDCODE stays empty, and nothing is copied.
+    ''' is shown and nothing is copied.
     ''' </summary>
     Private Sub LOG_BUTON_Click(sender As System.Object, e As System.EventArgs) Handles LOG_BUTON.Click
         COMPICK()

@@ -92,9 +92,16 @@ Public Class SetupTests
         Assert.AreEqual(1, Local("SELECT * FROM SQFILE").Rows.Count)
     End Sub
 
+    ' PICK DATA before the old file is selected shows the failed read and copies nothing.
     <Test()> Public Sub OldCompanyComesAcross()
         OldCompany("OLD RICE MILLS", "OR", "OR/1")
-        Dim f = OpenOldToNew()
+        Login().ToolStripMenuItem4.PerformClick()
+        Dim f = EMS.My.MyProject.Forms.oldtonew
+        f.cnm.Text = "OLD RICE MILLS"
+        f.LOG_BUTON.PerformClick()
+        Assert.AreEqual(1, Messages.Count)
+        Assert.AreEqual(0, Query("SELECT * FROM COMPFILE WHERE COMPCODE='OR'").Rows.Count)
+        f.C1Button1.PerformClick()
         Assert.IsTrue(f.cnm.Items.Contains("OLD RICE MILLS"))
         f.cnm.Text = "OLD RICE MILLS"
         f.LOG_BUTON.PerformClick()

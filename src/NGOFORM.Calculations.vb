@@ -121,6 +121,13 @@ Partial Public Class NGOFORM
         CCT.Text = DRNGO("CUSTOM_CL_TYPE")
         ngobank.Text = DRNGO("FBN_NGO_BANK")
         ngobankadd.Text = DRNGO("FBN_NGO_BANK_ADD")
+        brcd.Value = DRNGO("BRC_DATE")
+        plc.Text = DRNGO("BRC_PLACE")
+        nam.Text = DRNGO("BRC_NAME")
+        dsg.Text = DRNGO("BRC_DESIG")
+        ads.Text = DRNGO("BRC_ADDRESS")
+        fax.Text = DRNGO("BRC_FAX")
+        phn.Text = DRNGO("BRC_PHONE")
         DRNGO = Nothing
 
     End Sub

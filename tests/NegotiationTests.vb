@@ -71,7 +71,10 @@ Public Class NegotiationTests
         Assert.AreEqual("0443 1111", r("BRC_PHONE"))
         Assert.AreEqual("0443 2222", r("BRC_FAX"))
 
-        Leave(f.INVNO)
+        ' Opened again, the form shows the stored negotiation, its BRC details included.
+        f.Close()
+        f = OpenNegotiation("NGO-1")
+        Assert.AreEqual({"06/05/2024", "0443 1111", "0443 2222"}, {f.brcd.Text, f.phn.Text, f.fax.Text})
         Assert.AreEqual("FBN-9", f.FBN.Text)
         Assert.AreEqual("11/03/2024", f.FBND.Text)
         Assert.AreEqual("30/04/2024", f.DUD.Text)
